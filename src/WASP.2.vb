@@ -23,9 +23,7 @@ Partial Public Class WASP
     End Sub
 
 #Region " Locals "
-    Private Property waspSamiTmpFile As String ' This string holds the path to the first file we create. (Will delete it later when app closes.)
     Private Property waspSmilRealTextTmpFile As String 'Hold the old smilRealText file in case of a browser crash, unexpected double click, whatever.
-    Private Property waspQuickTimeTextTmpFile As String 'Hold the old waspQuickTimeText file in case of a browser crash, unexpected double click, whatever.
     Private Property shiftDown As Boolean
     Private Property zSleep As Boolean
     Private Property persistTitles As Boolean

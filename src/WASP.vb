@@ -277,9 +277,9 @@ Partial Public Class WASP
 	''' These three references are Nothing until they are assigned, so any member access on them
 	''' before that throws NullReferenceException.
 	''' </summary>
-	Private rpRealDefault As clsRealProperties
-	Private rpRealCustom As clsRealProperties
-	Private rpRealUse As clsRealProperties
+	Private rpRealDefault As New clsRealProperties
+	Private rpRealCustom As New clsRealProperties
+	Private rpRealUse As New clsRealProperties
 
 	''' <summary>
 	''' Timers, dialogs, the tooltip and the menu are not controls, so disposing the form's Controls
