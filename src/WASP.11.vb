@@ -80,7 +80,7 @@ Partial Public Class WASP
     Private Sub btnListClearSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnListClearSelected.Click
         'can't begin to imagine how to do this without a For Each loop
         Dim item As ListViewItem
-        For Each item In lvwSyncView.Items
+        For Each item In New ArrayList(lvwSyncView.Items)
             If item.Selected Then
                 lvwSyncView.Items.Remove(item)
             End If
@@ -337,7 +337,7 @@ Partial Public Class WASP
                         ' text entry followed by a final sleep. Any other failure shows the error
                         ' box and leaves strAfterText empty for this entry.
                         If i = cnt - 2 And LCase(Mid(lvwStorage(i).lvwType, 1, 4)) = "text" And LCase(Mid(lvwStorage(i + 1).lvwType, 1, 4)) = "slee" Then
-                            strAfterText = Mid(rtxLyrics.Text, lvwStorage(i).lvwPosition, rtxLyrics.TextLength - lvwStorage(i).lvwPosition)
+                            strAfterText = Mid(rtxLyrics.Text, lvwStorage(i).lvwPosition, rtxLyrics.TextLength - lvwStorage(i).lvwPosition + 1)
                         End If
                     Catch exc2 As Exception
                         Try
@@ -349,7 +349,7 @@ Partial Public Class WASP
                 End Try
 
             ElseIf i = cnt - 1 Then
-                strAfterText = Mid(rtxLyrics.Text, lvwStorage(i).lvwPosition, rtxLyrics.TextLength - lvwStorage(i).lvwPosition)
+                strAfterText = Mid(rtxLyrics.Text, lvwStorage(i).lvwPosition, rtxLyrics.TextLength - lvwStorage(i).lvwPosition + 1)
             Else
                 Try
                     MessageBox.Show("Sorry, but apparanetly we just hit a bug and it has splatted all over the windshield... err... I mean screen..." & Microsoft.VisualBasic.vbCrLf & "Please be kind and save your project then email it along with the text file to: " & Microsoft.VisualBasic.vbCrLf & Microsoft.VisualBasic.vbCrLf & vbTab & "support@audiosync.example" & Microsoft.VisualBasic.vbCrLf & Microsoft.VisualBasic.vbCrLf & "We'll fix the bug ASAP. Sorry for the inconvenience.", "Error - Please email support@audiosync.example", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -623,7 +623,7 @@ Partial Public Class WASP
             realHead.Append(" >" & Microsoft.VisualBasic.vbCrLf)
             realHead.Append("<font ")
             realHead.Append("color=""" & rpRealUse.strTextColor.ToString & """ ")
-            realHead.Append("size=""" & rpRealUse.intTextSize.ToString & " """)
+            realHead.Append("size=""" & rpRealUse.intTextSize.ToString & """ ")
             realHead.Append("face=""" & rpRealUse.strTextFontFace.ToString & """ ")
             realHead.Append(" >" & Microsoft.VisualBasic.vbCrLf)
         Catch exc As Exception

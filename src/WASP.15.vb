@@ -181,11 +181,16 @@ Partial Public Class WASP
 
     Public Sub CheckForExistingInstance()
         ' The count includes this process, so more than one means another copy with the same
-        ' process name is running.
-        If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
+        ' process name is running. Under Mono another copy goes by the runtime's name, and its
+        ' command line is what names this program.
+        Dim intCopies As Integer = Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length
+        For Each prcRuntime As Process In Process.GetProcessesByName("mono-sgen")
+            If File.Exists("/proc/" & prcRuntime.Id & "/cmdline") AndAlso Array.Exists(File.ReadAllText("/proc/" & prcRuntime.Id & "/cmdline").Split(Chr(0)), Function(strArg) Path.GetFileName(strArg) = Path.GetFileName(Application.ExecutablePath)) Then intCopies += 1
+        Next
+        If intCopies > 1 Then
             MessageBox.Show("AudioWASP is already running. You cannot have more than one instance open at a time. " + Chr(13) + Chr(10) + _
             "Check back often at updates.example for updates.", "Multiple Instances Forbidden", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            Application.Exit()
+            End
         End If
     End Sub
 
@@ -269,7 +274,12 @@ Partial Public Class WASP
     End Sub
 
     Private Sub mnuHelpIndex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpIndex.Click
-        System.Diagnostics.Process.Start(Application.StartupPath + "\Documentation\index.htm")
+        ' Mono's shell execute does not reach the system's opener, so there the page goes to xdg-open.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", """" & Path.GetFullPath(Application.StartupPath + "\Documentation\index.htm") & """")
+        Else
+            System.Diagnostics.Process.Start(Application.StartupPath + "\Documentation\index.htm")
+        End If
     End Sub
 
     Private Sub mnuOpenHtmlPreviewFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpenHtmlPreviewFolder.Click
