@@ -185,14 +185,11 @@ Public Class JobTests
     <Test>
     Public Sub J10_OpenBringsBackAudioLyricsAndRows()
         Dim strWav As String = MakeWav(12)
-        Dim strLyrics As String = MakeLyrics(Lyrics)
-        Dim strWasp As String = Path.Combine(strDir, "song.wasp")
-        File.WriteAllText(strWasp, strWav & "|" & strLyrics & "|AudioWASP" & vbNewLine & "01500|06|Title [ Persisting Titles... ]" & vbNewLine & "02500|17|Sleep" & vbNewLine)
-        Answer("Open", strWasp)
-        frm.mnuOpenSync.PerformClick()
+        OpenProject(strWav, Lyrics, "01500|06|Title [ Persisting Titles... ]", "02500|17|Sleep")
         Assert.That(frm.txtAudioFile.Text, [Is].EqualTo(strWav))
         Assert.That(frm.lblAudioDuration2.Text, [Is].EqualTo("00:12"))
         Assert.That(frm.rtxLyrics.Text, [Is].EqualTo(Lyrics))
+        Assert.That(frm.txtLyricsFileName.Text, [Is].EqualTo(Path.Combine(strDir, "lyrics.txt")))
         Assert.That(Rows(), [Is].EqualTo({"01500|06|world LINE BREAK sing along now|Title [ Persisting Titles... ]", "02500|17| |Sleep"}))
     End Sub
 

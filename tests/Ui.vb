@@ -10,6 +10,8 @@ Public MustInherit Class FormTest
     Private tmrAnswer As Timer
     ''' <summary>The file name the last answered file dialog offered before it was filled.</summary>
     Protected strOffered As String
+    ''' <summary>How many dialogs have been answered.</summary>
+    Protected intAnswered As Integer
 
     <SetUp>
     Public Sub OpenForm()
@@ -33,7 +35,7 @@ Public MustInherit Class FormTest
 
     ''' <summary>
     ''' Answers every dialog the form opens until StopAnswering: a file dialog gets strFileName (when
-    ''' given) and then its button strButton is pressed, as is a message box's.
+    ''' given) and then its button strButton is pressed, as is a message box's; one without it gets OK.
     ''' </summary>
     Protected Sub Answer(ByVal strButton As String, Optional ByVal strFileName As String = Nothing)
         StopAnswering()
@@ -44,7 +46,9 @@ Public MustInherit Class FormTest
                                        Dim cbxName As ComboBox = dlg.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                                        If cbxName IsNot Nothing Then strOffered = cbxName.Text
                                        If cbxName IsNot Nothing AndAlso strFileName IsNot Nothing Then cbxName.Text = strFileName
-                                       dlg.Controls.OfType(Of Button)().First(Function(b) b.Text = strButton).PerformClick()
+                                       intAnswered += 1
+                                       Dim btnAll = dlg.Controls.OfType(Of Button)()
+                                       If btnAll.Any(Function(b) b.Text = strButton) Then btnAll.First(Function(b) b.Text = strButton).PerformClick() Else btnAll.First(Function(b) b.Text = "OK").PerformClick()
                                    End Sub
         tmrAnswer.Start()
     End Sub
@@ -131,6 +135,15 @@ Public MustInherit Class FormTest
     Protected Sub OpenLyrics(ByVal strText As String)
         Answer("Open", MakeLyrics(strText))
         frm.btnOpenTexta.PerformClick()
+        StopAnswering()
+    End Sub
+
+    ''' <summary>Opens a project of strAudio, the lyrics strLyrics and "time|position|type" rows.</summary>
+    Protected Sub OpenProject(ByVal strAudio As String, ByVal strLyrics As String, ByVal ParamArray strRows() As String)
+        Dim strWasp As String = Path.Combine(strDir, "song.wasp")
+        File.WriteAllText(strWasp, strAudio & "|" & MakeLyrics(strLyrics) & "|AudioWASP" & vbNewLine & String.Join(vbNewLine, strRows) & vbNewLine)
+        Answer("Open", strWasp)
+        frm.mnuOpenSync.PerformClick()
         StopAnswering()
     End Sub
 

@@ -1,0 +1,130 @@
+''' <summary>
+''' The rules the jobs rest on, and the harmless mistakes their code checks for.
+''' </summary>
+<TestFixture>
+Public Class RuleTests
+    Inherits FormTest
+
+    Private Const Words As String = "Intro aa bb cc dd ee"
+
+    <Test>
+    Public Sub ClicksOnWordEdgesRecordTheWordStartAndWhatFollows()
+        Record(JobTests.Lyrics, {500, 600, 700, 800}, {0, 5, 12, 26})
+        Assert.That(Rows(), [Is].EqualTo({
+            "00500|01|hello world LINE BREAK sing along now|Text  [ Persisting Titles... ]",
+            "00600|06|world LINE BREAK sing along now|Text  [ Persisting Titles... ]",
+            "00700|12|sing along now|Text  [ Persisting Titles... ]",
+            "00800|23|now|Text  [ Persisting Titles... ]"}))
+    End Sub
+
+    <Test>
+    Public Sub CaptionsCarryPersistingTitlesBlankSleepsAndShowOtherTitlesOnce()
+        OpenProject(MakeWav(12), Words, "1000|01|Title [ Persisting Titles... ]", "2000|06|Text  [ Persisting Titles... ]", "3000|09|Sleep",
+                    "4000|12|Text  [ Persisting Titles... ]", "5000|15|Title ", "6000|18|Text  ")
+        Click(frm.btnCreateSmil)
+        Dim strSami As String = File.ReadAllText(Startup("AudioWASPtmp/Sami.smi"))
+        Dim fnSync As Func(Of Integer, String, String, String) = Function(intMs, strTitle, strText) "<sync start=""" & intMs & """>" & vbCrLf &
+            vbTab & "<p class=""encc"" id=""source"">" & strTitle & vbCrLf & vbTab & "</p>" & vbCrLf & vbTab & "<p class=""encc"">" & strText & vbCrLf & vbTab & "</p>" & vbCrLf & "</sync>"
+        Assert.That(strSami, Does.Contain(fnSync(2000, "Intro", "aa bb")).And.Contain(fnSync(3000, "&nbsp; ", "&nbsp; ")).And.Contain(fnSync(4000, "Intro", "cc")).And.Contain(fnSync(6000, "dd", "ee")))
+        Assert.That(strSami, Does.Not.Contain("<sync start=""1000"">").And.Not.Contain("<sync start=""5000"">"))
+        Dim strRealText As String = File.ReadAllText(Startup("AudioWASPtmp/RealText.rt"))
+        Assert.That(strRealText, Does.Contain("<font color=""#FFFFFF"" size=""3"" face=""Arial""  >"))
+        Assert.That(strRealText, Does.Contain("<time begin=""00:00:04""/><clear/>" & vbCrLf & "<font size=""5"" face=""Arial"" color=""#FFFFFF"">Intro<br>" & vbCrLf & "</font>" & vbCrLf & "<center>cc" & vbCrLf & "</center><br>"))
+    End Sub
+
+    <Test>
+    Public Sub SyncViewNamesTitlesAndSleeps()
+        OpenProject(MakeWav(12), Words, "1000|01|Title [ Persisting Titles... ]", "3000|09|Sleep", "5000|12|Text  ")
+        frm.chkSyncText.Checked = True
+        Seek(1100)
+        Click(frm.btnPlaya)
+        Assert.That(WaitFor(Function() frm.rtxSyncView.Text.StartsWith("Title (persisted): ")), "the sync view shows: " & frm.rtxSyncView.Text)
+        Seek(3100)
+        Assert.That(WaitFor(Function() frm.rtxSyncView.Text = "Sleeping..."), "the sync view shows: " & frm.rtxSyncView.Text)
+    End Sub
+
+    <Test>
+    Public Sub AnUntickedSettingUsesTheDefaultAndResetsTheFieldOnlyWhenAsked()
+        frm.lbxChoosePlayer.SelectedIndex = 1
+        frm.txtRealName.Text = "Custom"
+        frm.chkRealName.Checked = False
+        Assert.That({frm.txtRealName.Text, RealUse().strName}, [Is].EqualTo({"AudioWaspRealPlayer", "AudioWaspRealPlayer"}))
+        frm.chkRealName.Checked = True
+        frm.chkRealUpdateToDefaults.Checked = False
+        frm.txtRealName.Text = "Custom"
+        frm.chkRealName.Checked = False
+        Assert.That({frm.txtRealName.Text, RealUse().strName}, [Is].EqualTo({"Custom", "AudioWaspRealPlayer"}))
+        frm.chkRealName.Checked = True
+        Assert.That(RealUse().strName, [Is].EqualTo("Custom"))
+        frm.cbxRealTitleFontFace.Text = "Verdana"
+        frm.chkRealTitleFontFace.Checked = False
+        Assert.That({frm.cbxRealTitleFontFace.Text, RealUse().strTitleFontFace, RealUse().intTextSize.ToString()}, [Is].EqualTo({"Verdana", "Arial", "3"}))
+    End Sub
+
+    <Test>
+    Public Sub CenterAndMaintainAspectAreNeverBothTrue()
+        frm.lbxChoosePlayer.SelectedIndex = 1
+        Click(frm.btnRealCenter)
+        Assert.That({RealUse().blnCenter, RealUse().blnMaintainaspect}, [Is].EqualTo({True, False}))
+        Assert.That(frm.btnRealMaintainaspect.Text, [Is].EqualTo("False"))
+        Click(frm.btnRealMaintainaspect)
+        Assert.That({RealUse().blnCenter, RealUse().blnMaintainaspect}, [Is].EqualTo({False, True}))
+        Assert.That(frm.btnRealCenter.Text, [Is].EqualTo("False"))
+    End Sub
+
+    <Test>
+    Public Sub NumbersAreRoundedToEvenAndNegativesFlooredAtZeroOnLeaving()
+        frm.lbxChoosePlayer.SelectedIndex = 1
+        frm.c1nudRealHeight.Text = "-3"
+        Leave(frm.c1nudRealHeight)
+        frm.c1nudRealTextSize.Text = "2.5"
+        Leave(frm.c1nudRealTextSize)
+        frm.c1nudRealNumLoop.Text = "3.5"
+        Leave(frm.c1nudRealNumLoop)
+        Assert.That({frm.c1nudRealHeight.Text, frm.c1nudRealTextSize.Text, frm.c1nudRealNumLoop.Text}, [Is].EqualTo({"0", "2", "4"}))
+        Assert.That({RealUse().intHeight, RealUse().intTextSize, RealUse().intNumloop}, [Is].EqualTo({0, 2, 4}))
+    End Sub
+
+    <Test>
+    Public Sub TargetNamesGetTheirExtension()
+        frm.lbxChoosePlayer.SelectedIndex = 1
+        frm.chkRealTextTarget.Checked = True
+        frm.txtRealTextTarget.Text = "captions"
+        Leave(frm.txtRealTextTarget)
+        frm.chkRealSmilTarget.Checked = True
+        frm.txtRealSmilTarget.Text = "show.SMIL"
+        Leave(frm.txtRealSmilTarget)
+        Assert.That({frm.txtRealTextTarget.Text, frm.txtRealSmilTarget.Text}, [Is].EqualTo({"captions.rt", "show.SMIL"}))
+        Assert.That({RealUse().strRealTextSrc, RealUse().strSrc}, [Is].EqualTo({"captions.rt", "show.SMIL"}))
+    End Sub
+
+    <Test>
+    Public Sub TheWebUrlPrefixesTheSmilSourcesOnceAndOnlyWhenGiven()
+        frm.lbxChoosePlayer.SelectedIndex = 1
+        frm.txtWebUrl.Text = "http://media.example/"
+        Click(frm.btnGenerateWebHtml)
+        Assert.That(frm.rtxSmil.Text, Does.Contain("<audio src=""http://media.example/RealPlayerTemplate01.MP3"""))
+        frm.txtWebUrl.Text = "http://"
+        Click(frm.btnGenerateWebHtml)
+        Assert.That(frm.rtxSmil.Text, Does.Contain("<audio src=""RealPlayerTemplate01.MP3"""))
+    End Sub
+
+    <Test>
+    Public Sub CreateSyncWithNoAudioWarnsAndStillWritesTheCaptions()
+        OpenLyrics(Words)
+        Answer("OK")
+        Click(frm.btnCreateSmil)
+        Assert.That(intAnswered, [Is].GreaterThan(0))
+        Assert.That(frm.rtxSami.Text, Does.StartWith("<SAMI>"))
+        Assert.That(File.ReadAllText(Startup("AudioWASPtmp/QuickTimeText.txt")), Does.StartWith("{QTtext}"))
+    End Sub
+
+    <Test>
+    Public Sub AProjectWhoseAudioIsGoneSaysSoAndStillLoadsTheRest()
+        OpenProject(Path.Combine(strDir, "gone.wav"), Words, "1000|06|Text  ")
+        Assert.That(intAnswered, [Is].EqualTo(2))
+        Assert.That(frm.txtAudioFile.Text, [Is].EqualTo("Audio/Video Media File Name"))
+        Assert.That(frm.rtxLyrics.Text, [Is].EqualTo(Words))
+        Assert.That(Rows(), [Is].EqualTo({"1000|06|aa bb cc dd ee|Text  "}))
+    End Sub
+End Class
