@@ -5,8 +5,7 @@
 Namespace AxVBOLock
 
     Public Class AxLockIt
-        Inherits Control
-        Implements ISupportInitialize
+        Inherits AxControl
 
         ''' <summary>
         ''' What GetTrialStatus answers: an unregistered trial.
@@ -19,8 +18,6 @@ Namespace AxVBOLock
         Public Event OnMissing As EventHandler
         Public Event OnVerified As EventHandler
 
-        Public Property OcxState As AxHost.State
-        Public Property ContainingControl As ContainerControl
         Public Property Hidden As Boolean
 
         Public Sub AntiDump()
@@ -44,12 +41,6 @@ Namespace AxVBOLock
         Public Function GetTrialStatus() As Integer
             Return TrialStatusUnregistered
         End Function
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
 End Namespace

@@ -4,8 +4,7 @@
 Namespace AxSHDocVw
 
     Public Class AxWebBrowser
-        Inherits Control
-        Implements ISupportInitialize
+        Inherits AxControl
 
         Private ReadOnly txtDocument As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill}
 
@@ -13,21 +12,12 @@ Namespace AxSHDocVw
             Controls.Add(txtDocument)
         End Sub
 
-        Public Property OcxState As AxHost.State
-        Public Property ContainingControl As ContainerControl
-
         Public Sub Navigate(ByVal URL As String)
             If System.IO.File.Exists(URL) Then
                 txtDocument.Text = System.IO.File.ReadAllText(URL)
             Else
                 txtDocument.Text = "The page cannot be found: " & URL
             End If
-        End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

@@ -18,8 +18,7 @@ End Namespace
 Namespace AxMicrosoft.MediaPlayer.Interop
 
     Public Class AxWindowsMediaPlayer
-        Inherits Control
-        Implements ISupportInitialize
+        Inherits AxControl
 
         Private strUrl As String = ""
 
@@ -28,8 +27,6 @@ Namespace AxMicrosoft.MediaPlayer.Interop
             Ctlcontrols = New PlayerControls(Me)
         End Sub
 
-        Public Property OcxState As AxHost.State
-        Public Property ContainingControl As ContainerControl
         Public ReadOnly Property settings As PlayerSettings
         Public ReadOnly Property Ctlcontrols As PlayerControls
         Public Property currentMedia As Microsoft.MediaPlayer.Interop.IWMPMedia
@@ -53,12 +50,6 @@ Namespace AxMicrosoft.MediaPlayer.Interop
         Public Function newMedia(ByVal path As String) As Microsoft.MediaPlayer.Interop.IWMPMedia
             Return New MediaFile(path)
         End Function
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
 
         Private Class MediaFile
             Implements Microsoft.MediaPlayer.Interop.IWMPMedia
