@@ -97,10 +97,10 @@ Partial Public Class WASP
             End While
 
             'strip trailing
-            While Mid(theStr, theStr.Length, 1) = WordWrapOff Or _
+            While theStr.Length > 0 AndAlso (Mid(theStr, theStr.Length, 1) = WordWrapOff Or _
                 Mid(theStr, theStr.Length, 1) = pattern1 Or _
                 Mid(theStr, theStr.Length, 1) = pattern2 Or _
-                Mid(theStr, theStr.Length, 1) = pattern3
+                Mid(theStr, theStr.Length, 1) = pattern3)
                 theStr = Mid(theStr, 1, theStr.Length - 1)
             End While
 

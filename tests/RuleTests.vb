@@ -33,6 +33,13 @@ Public Class RuleTests
     End Sub
 
     <Test>
+    Public Sub AClickPastTheLastLineGivesABlankCaption()
+        OpenProject(MakeWav(12), "hello world" & vbLf, "1000|01|Text  ", "2000|12|Text  ")
+        Click(frm.btnCreateSmil)
+        Assert.That(File.ReadAllText(Startup("AudioWASPtmp/Sami.smi")), Does.Contain(vbTab & "<p class=""encc"">hello world" & vbCrLf).And.Contain(vbTab & "<p class=""encc"">" & vbCrLf))
+    End Sub
+
+    <Test>
     Public Sub SyncViewNamesTitlesAndSleeps()
         OpenProject(MakeWav(12), Words, "1000|01|Title [ Persisting Titles... ]", "3000|09|Sleep", "5000|12|Text  ")
         frm.chkSyncText.Checked = True
@@ -114,7 +121,7 @@ Public Class RuleTests
         OpenLyrics(Words)
         Answer("OK")
         Click(frm.btnCreateSmil)
-        Assert.That(intAnswered, [Is].GreaterThan(0))
+        Assert.That(strAnswered, Does.Contain("QuickTime text sync generation failed...").And.Contain("RealText file generation failed..."))
         Assert.That(frm.rtxSami.Text, Does.StartWith("<SAMI>"))
         Assert.That(File.ReadAllText(Startup("AudioWASPtmp/QuickTimeText.txt")), Does.StartWith("{QTtext}"))
     End Sub
@@ -122,7 +129,7 @@ Public Class RuleTests
     <Test>
     Public Sub AProjectWhoseAudioIsGoneSaysSoAndStillLoadsTheRest()
         OpenProject(Path.Combine(strDir, "gone.wav"), Words, "1000|06|Text  ")
-        Assert.That(intAnswered, [Is].EqualTo(2))
+        Assert.That(strAnswered, Does.Contain("Audio File Does Not Exist"))
         Assert.That(frm.txtAudioFile.Text, [Is].EqualTo("Audio/Video Media File Name"))
         Assert.That(frm.rtxLyrics.Text, [Is].EqualTo(Words))
         Assert.That(Rows(), [Is].EqualTo({"1000|06|aa bb cc dd ee|Text  "}))

@@ -10,8 +10,8 @@ Public MustInherit Class FormTest
     Private tmrAnswer As Timer
     ''' <summary>The file name the last answered file dialog offered before it was filled.</summary>
     Protected strOffered As String
-    ''' <summary>How many dialogs have been answered.</summary>
-    Protected intAnswered As Integer
+    ''' <summary>The titles of the dialogs answered.</summary>
+    Protected strAnswered As New List(Of String)
 
     <SetUp>
     Public Sub OpenForm()
@@ -40,13 +40,15 @@ Public MustInherit Class FormTest
     Protected Sub Answer(ByVal strButton As String, Optional ByVal strFileName As String = Nothing)
         StopAnswering()
         tmrAnswer = New Timer With {.Interval = 50}
+        Dim dlgLast As Form = Nothing
         AddHandler tmrAnswer.Tick, Sub()
                                        Dim dlg As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                                       If dlg Is Nothing Then Return
+                                       If dlg Is Nothing OrElse dlg Is dlgLast Then Return
+                                       dlgLast = dlg
                                        Dim cbxName As ComboBox = dlg.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                                        If cbxName IsNot Nothing Then strOffered = cbxName.Text
                                        If cbxName IsNot Nothing AndAlso strFileName IsNot Nothing Then cbxName.Text = strFileName
-                                       intAnswered += 1
+                                       strAnswered.Add(dlg.Text)
                                        Dim btnAll = dlg.Controls.OfType(Of Button)()
                                        If btnAll.Any(Function(b) b.Text = strButton) Then btnAll.First(Function(b) b.Text = strButton).PerformClick() Else btnAll.First(Function(b) b.Text = "OK").PerformClick()
                                    End Sub
