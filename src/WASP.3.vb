@@ -96,7 +96,7 @@ Partial Public Class WASP
         Me.chkRealTopAudioMargin.Name = "chkRealTopAudioMargin"
         Me.chkRealTopAudioMargin.Size = New System.Drawing.Size(96, 16)
         Me.chkRealTopAudioMargin.TabIndex = 32
-        Me.chkRealTopAudioMargin.Text = "Top Med Margin"
+        Me.chkRealTopAudioMargin.Text = "Media Top"
         '
         'chkRealLeftAudioMargin
         '
@@ -105,7 +105,7 @@ Partial Public Class WASP
         Me.chkRealLeftAudioMargin.Name = "chkRealLeftAudioMargin"
         Me.chkRealLeftAudioMargin.Size = New System.Drawing.Size(96, 16)
         Me.chkRealLeftAudioMargin.TabIndex = 33
-        Me.chkRealLeftAudioMargin.Text = "Left Med Margin"
+        Me.chkRealLeftAudioMargin.Text = "Media Left"
         '
         'gbxRealDomNames
         '
@@ -221,7 +221,7 @@ Partial Public Class WASP
         Me.chkRealMediaBackgroundcolor.Name = "chkRealMediaBackgroundcolor"
         Me.chkRealMediaBackgroundcolor.Size = New System.Drawing.Size(96, 16)
         Me.chkRealMediaBackgroundcolor.TabIndex = 15
-        Me.chkRealMediaBackgroundcolor.Text = "Text Background"
+        Me.chkRealMediaBackgroundcolor.Text = "Caption BG"
         Me.ttpDescription.SetToolTip(Me.chkRealMediaBackgroundcolor, "Set the background color of the caption region.")
         '
         'chkRealTitleFontFace
