@@ -274,8 +274,8 @@ Partial Public Class WASP
 	Private lvwStorage As lvwItemsCollection
 
 	''' <summary>
-	''' These three references are Nothing until they are assigned, so any member access on them
-	''' before that throws NullReferenceException.
+	''' These three records are created with the form, before InitializeComponent raises the
+	''' TextChanged and CheckedChanged handlers that use them.
 	''' </summary>
 	Private rpRealDefault As New clsRealProperties
 	Private rpRealCustom As New clsRealProperties
