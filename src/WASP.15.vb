@@ -33,7 +33,7 @@ Partial Public Class WASP
             If chkRealSmilTarget.Checked Then
                 strRealSmilTarget = txtRealSmilTarget.Text
             Else
-                strRealSmilTarget = "AudioWaspRealSmil.smil"
+                strRealSmilTarget = "AudioWASPRealSmil.smil"
             End If
             Dim strRealAudioTarget As String
             If chkRealAudioTarget.Checked Then

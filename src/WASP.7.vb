@@ -508,9 +508,9 @@ Partial Public Class WASP
         '
         Me.lblAudioPosition3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblAudioPosition3.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.lblAudioPosition3.Location = New System.Drawing.Point(176, 90)
+        Me.lblAudioPosition3.Location = New System.Drawing.Point(176, 91)
         Me.lblAudioPosition3.Name = "lblAudioPosition3"
-        Me.lblAudioPosition3.Size = New System.Drawing.Size(88, 14)
+        Me.lblAudioPosition3.Size = New System.Drawing.Size(88, 15)
         Me.lblAudioPosition3.TabIndex = 24
         Me.lblAudioPosition3.Text = "0.000 s"
         Me.lblAudioPosition3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -568,7 +568,7 @@ Partial Public Class WASP
         Me.lblAudioPosition2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lblAudioPosition2.Location = New System.Drawing.Point(176, 76)
         Me.lblAudioPosition2.Name = "lblAudioPosition2"
-        Me.lblAudioPosition2.Size = New System.Drawing.Size(88, 14)
+        Me.lblAudioPosition2.Size = New System.Drawing.Size(88, 15)
         Me.lblAudioPosition2.TabIndex = 24
         Me.lblAudioPosition2.Text = "0.000 s"
         Me.lblAudioPosition2.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -510,7 +510,7 @@ Partial Public Class WASP
         'dlgSaveSmil
         '
         Me.dlgSaveSmil.Filter = "SMIL Files (*.smil)|*.smil"
-        Me.dlgSaveSmil.Title = "Save RealText File"
+        Me.dlgSaveSmil.Title = "Save SMIL File"
         '
         'tmrExit
         '

@@ -47,6 +47,7 @@ Public Class JobTests
         Click(frm.btnPlayb)
         Assert.That(WaitFor(Function() frm.trkAudioPosition.Value > 0), "the seek bar does not follow the playing position")
         Assert.That(frm.lblAudioPosition2.Text, Does.EndWith(" s").And.Not.StartWith("00:00:00 s"))
+        Assert.That({frm.lblAudioPosition2, frm.lblAudioPosition3}.Select(Function(l) l.ClientSize.Height), Has.All.AtLeast(frm.lblAudioPosition2.Font.Height), "a position box has no room for its line")
         Click(frm.btnPauseb)
         Seek(10000)
         Assert.That(ctl.currentPosition, [Is].EqualTo(10.0))
@@ -233,7 +234,8 @@ Public Class JobTests
         Assert.That(frm.rtxHtml.Text, Does.Contain("<PARAM NAME=""SRC"" VALUE=""AudioWASPRealSmil.smil"">"))
         Assert.That(File.ReadAllText(strPreview & "AudioWASPRealHtml.htm"), Does.Contain("<PARAM NAME=""SRC"" VALUE=""AudioWASPRealSmil.smil"">"))
         Assert.That(frm.rtxSmil.Text, Does.Contain("<textstream src=""RealText.rt""").And.Contain("<audio src=""song12.wav"""))
-        Assert.That(File.ReadAllText(strPreview & "AudioWaspRealSmil.smil"), Does.Contain("<audio src=""song12.wav"""))
+        Assert.That(Directory.GetFiles(strPreview).Select(Function(f) Path.GetFileName(f)), Has.Member("AudioWASPRealSmil.smil"))
+        Assert.That(File.ReadAllText(strPreview & "AudioWASPRealSmil.smil"), Does.Contain("<audio src=""song12.wav"""))
         Assert.That(File.Exists(strPreview & "song12.wav") And File.Exists(strPreview & "RealText.rt"))
         Assert.That(frm.axbPlayerHtml.Controls(0).Text, Does.Contain("<PARAM NAME=""SRC"" VALUE=""AudioWASPRealSmil.smil"">"))
         frm.txtWebUrl.Text = "http://media.example/songs"
@@ -251,14 +253,15 @@ Public Class JobTests
         frm.chkRealSmilTarget.Checked = True
         frm.txtRealSmilTarget.Text = "mine.smil"
         frm.chkRealTextTarget.Checked = True
-        For Each tpl In {Tuple.Create(frm.btnSaveHtml, frm.rtxHtml, "page.htm", ""), Tuple.Create(frm.btnSaveSmil, frm.rtxSmil, "out.smil", "mine.smil"),
-                         Tuple.Create(frm.btnSaveRealText, frm.rtxRealText, "out.rt", "RealText.rt"), Tuple.Create(frm.btnSaveSami, frm.rtxSami, "out.smi", ""),
-                         Tuple.Create(frm.btnSaveQuickTimeText, frm.rtxQuickTimeText, "out.txt", "")}
+        For Each tpl In {Tuple.Create(frm.btnSaveHtml, frm.rtxHtml, "page.htm", "", "Save HTML"), Tuple.Create(frm.btnSaveSmil, frm.rtxSmil, "out.smil", "mine.smil", "Save SMIL File"),
+                         Tuple.Create(frm.btnSaveRealText, frm.rtxRealText, "out.rt", "RealText.rt", "Save RealText File"), Tuple.Create(frm.btnSaveSami, frm.rtxSami, "out.smi", "", "Save SAMI file"),
+                         Tuple.Create(frm.btnSaveQuickTimeText, frm.rtxQuickTimeText, "out.txt", "", "Save QuickTime Text")}
             Dim strPath As String = Path.Combine(strDir, tpl.Item3)
             Answer("Save", strPath)
             Click(tpl.Item1)
             Assert.That(File.ReadAllText(strPath), [Is].EqualTo(tpl.Item2.Text & Environment.NewLine), tpl.Item3)
             Assert.That(frm.Text, [Is].EqualTo(strPath))
+            Assert.That(strAnswered.Last(), [Is].EqualTo(tpl.Item5))
             If tpl.Item4 <> "" Then Assert.That(strOffered, [Is].EqualTo(tpl.Item4))
         Next
     End Sub
