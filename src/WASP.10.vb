@@ -125,8 +125,8 @@ Partial Public Class WASP
             Me.Text = filename
 
 
-        Catch
-
+        Catch ex As Exception
+            MsgBox("We encountered an error: " & ex.Message)
         End Try
     End Function
 
@@ -141,6 +141,7 @@ Partial Public Class WASP
             dlgOpenAudio.ShowDialog()
             If File.Exists(dlgOpenAudio.FileName) Then
 
+                wmpPlayer.settings.autoStart = False
                 wmpPlayer.URL = dlgOpenAudio.FileName
                 wmpPlayer.newMedia(wmpPlayer.URL.ToString)
 
@@ -463,7 +464,7 @@ Partial Public Class WASP
             ' Playback is stopped first so the timer does not move the seek bar while the position
             ' is changed.
             stopPlayer()
-            wmpPlayer.Ctlcontrols.currentPosition = Math.Abs(audioDuration - 0.01)
+            wmpPlayer.Ctlcontrols.currentPosition = Math.Abs(audioDuration / 1000 - 0.01)
             trkAudioPosition.Value = 1000 * wmpPlayer.Ctlcontrols.currentPosition
 
             setSeekBarCurrentPosition()

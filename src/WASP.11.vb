@@ -333,11 +333,13 @@ Partial Public Class WASP
 
                 Catch exc As Exception
                     Try
-                        ' Only the second-to-last entry is rescued here, and only when it is a
-                        ' text entry followed by a final sleep. Any other failure shows the error
-                        ' box and leaves strAfterText empty for this entry.
-                        If i = cnt - 2 And LCase(Mid(lvwStorage(i).lvwType, 1, 4)) = "text" And LCase(Mid(lvwStorage(i + 1).lvwType, 1, 4)) = "slee" Then
+                        ' A text entry followed by nothing but sleeps takes the rest of the lyrics.
+                        ' Any other failure of a text or title span shows the error box and leaves
+                        ' strAfterText empty for this entry.
+                        If i + j = cnt And LCase(Mid(lvwStorage(i).lvwType, 1, 4)) = "text" Then
                             strAfterText = Mid(rtxLyrics.Text, lvwStorage(i).lvwPosition, rtxLyrics.TextLength - lvwStorage(i).lvwPosition + 1)
+                        ElseIf i + j < cnt And LCase(Mid(lvwStorage(i).lvwType, 1, 4)) <> "slee" Then
+                            Throw exc
                         End If
                     Catch exc2 As Exception
                         Try

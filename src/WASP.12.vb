@@ -123,7 +123,7 @@ Partial Public Class WASP
     ''' <summary>
     ''' Writes the box's text to the chosen file, replacing any existing file, and WriteLine adds a
     ''' trailing line break. The title bar shows the path only after the write completes. Any
-    ''' exception, such as a denied write, is swallowed without a message. Cancel writes nothing.
+    ''' exception, such as a denied write, is shown in a message. Cancel writes nothing.
     ''' </summary>
     Private Function saveHtml(ByVal theBox As Object) As Boolean
         Dim returnVal As Boolean
@@ -150,8 +150,8 @@ Partial Public Class WASP
 
                     Me.Text = strFileName
             End Select
-        Catch
-
+        Catch ex As Exception
+            MsgBox("We encountered an error: " & ex.Message)
         End Try
 
     End Function
@@ -190,8 +190,8 @@ Partial Public Class WASP
 
                     Me.Text = strFileName
             End Select
-        Catch
-
+        Catch ex As Exception
+            MsgBox("We encountered an error: " & ex.Message)
         End Try
 
     End Function
@@ -230,8 +230,8 @@ Partial Public Class WASP
 
                     Me.Text = strFileName
             End Select
-        Catch
-
+        Catch ex As Exception
+            MsgBox("We encountered an error: " & ex.Message)
         End Try
 
     End Function
@@ -261,8 +261,8 @@ Partial Public Class WASP
 
                     Me.Text = strFileName
             End Select
-        Catch
-
+        Catch ex As Exception
+            MsgBox("We encountered an error: " & ex.Message)
         End Try
 
     End Function
@@ -300,8 +300,8 @@ Partial Public Class WASP
 
                     Me.Text = strFileName
             End Select
-        Catch
-
+        Catch ex As Exception
+            MsgBox("We encountered an error: " & ex.Message)
         End Try
 
     End Function

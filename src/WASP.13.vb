@@ -379,7 +379,7 @@ Partial Public Class WASP
     Private Sub chkRealRealTextSrc_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkRealRealTextSrc.CheckedChanged
         If chkRealRealTextSrc.Checked = False And chkRealUpdateToDefaults.Checked = True Then
 
-            If File.Exists(Path.GetFileName(Application.StartupPath.ToString & "\AudioWASPtmp\RealText.rt")) = True Then
+            If File.Exists(Application.StartupPath.ToString & "\AudioWASPtmp\RealText.rt") = True Then
 
                 'file exists
                 If MessageBox.Show("The preview directory already contains a file with the same name. Shall I overwrite it?", "Overwrite RealText Preview file", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then

@@ -532,13 +532,13 @@ Partial Public Class WASP
 
     ''' <summary>
     ''' Copies the chosen audio file into HtmlPreview so the generated page can refer to it by file
-    ''' name alone. The copy runs only when no file of that name is there yet; the True argument
-    ''' lets File.Copy overwrite.
+    ''' name alone. The copy runs only when the source exists and no file of that name is there yet;
+    ''' the True argument lets File.Copy overwrite.
     ''' </summary>
     Private Sub btnGenerateLocalHtml_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGenerateLocalHtml.Click
         ' The existence check takes its file name from txtRealAudioSrc, and the copy target takes
         ' it from rpRealUse.strAudioSrc.
-        If Not System.IO.File.Exists(Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" _
+        If System.IO.File.Exists(Me.txtRealAudioSrc.Text) And Not System.IO.File.Exists(Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" _
         & System.IO.Path.GetFileName(Me.txtRealAudioSrc.Text)) Then
             System.IO.File.Copy(txtRealAudioSrc.Text, Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" _
                     & System.IO.Path.GetFileName(rpRealUse.strAudioSrc), True)
@@ -563,7 +563,7 @@ Partial Public Class WASP
     ''' The same audio copy as the local button, so either button can be used first.
     ''' </summary>
     Private Sub btnGenerateWebHtml_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGenerateWebHtml.Click
-        If Not System.IO.File.Exists(Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" _
+        If System.IO.File.Exists(Me.txtRealAudioSrc.Text) And Not System.IO.File.Exists(Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" _
         & System.IO.Path.GetFileName(Me.txtRealAudioSrc.Text)) Then
             System.IO.File.Copy(txtRealAudioSrc.Text, Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" _
                     & System.IO.Path.GetFileName(rpRealUse.strAudioSrc), True)

@@ -196,8 +196,7 @@ Partial Public Class WASP
 
     Private Sub mnuOpenSync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpenSync.Click
 
-        dlgOpenWasp.ShowDialog()
-        If File.Exists(dlgOpenWasp.FileName) Then
+        If dlgOpenWasp.ShowDialog() = DialogResult.OK AndAlso File.Exists(dlgOpenWasp.FileName) Then
             Dim strWaspOpenFileName As System.IO.StreamReader = File.OpenText(dlgOpenWasp.FileName)
             Dim strWaspFileName As String = Path.GetFullPath(dlgOpenWasp.FileName.ToString)
             Dim strSplitStuff(3) As String 'Initializing this to prevent error of the array being zero... doesn't seem to matter in code though.
@@ -210,6 +209,7 @@ Partial Public Class WASP
             ' derived.
             strSplitStuff = strLineIn.Split("|")
             If File.Exists(strSplitStuff(0)) Then
+                wmpPlayer.settings.autoStart = False
                 wmpPlayer.URL = strSplitStuff(0)
                 wmpPlayer.newMedia(wmpPlayer.URL.ToString)
                 ' Spins on the UI thread until the player reports ready; nothing else in this
@@ -236,6 +236,7 @@ Partial Public Class WASP
                 Dim strLyricsFileName As System.IO.StreamReader = File.OpenText(strSplitStuff(1))
                 Dim strLyricsFileFullPath As String = Path.GetFullPath(strSplitStuff(1))
                 rtxLyrics.Text = strLyricsFileName.ReadToEnd
+                strLyricsFileName.Close()
                 txtLyricsFileName.Text = strSplitStuff(1)
                 rtxLyrics.Focus()
             Else
@@ -249,6 +250,7 @@ Partial Public Class WASP
             ' Five slots; columns 0 to 3 are filled and slot 4 stays Nothing.
             Dim strOneItem(4) As String
             strLineIn = strWaspOpenFileName.ReadLine
+            lvwSyncView.Items.Clear()
             ' ReadLine returns Nothing at end of file, and VB treats Nothing as equal to "", so
             ' the loop stops at end of file or at the first empty line. A line with fewer than
             ' three "|" fields throws here.
@@ -270,6 +272,7 @@ Partial Public Class WASP
                 lvwSyncView.Items.Add(oneListItem)
                 strLineIn = strWaspOpenFileName.ReadLine
             Loop
+            strWaspOpenFileName.Close()
         End If
     End Sub
 
@@ -284,7 +287,7 @@ Partial Public Class WASP
 
     Private Sub mnuOpenHtmlPreviewFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpenHtmlPreviewFolder.Click
 
-        Dim processTarget As String = "%SystemRoot%\iexplore.exe"
+        Dim processTarget As String = Environment.ExpandEnvironmentVariables("%ProgramFiles%\Internet Explorer\iexplore.exe")
         Dim argument As String = "file:\\\" & Application.StartupPath & "\AudioWASPHtml\HtmlPreview\Control-play.gif"
         Try
             Process.Start(processTarget, argument)

@@ -56,7 +56,7 @@ Public Class JobTests
         Assert.That(ctl.currentPosition, [Is].EqualTo(13.0))
         Assert.That(frm.lblAudioPosition3.Text, [Is].EqualTo("00:00:13 s"))
         Click(frm.btnEndb)
-        Assert.That(ctl.currentPosition, [Is].EqualTo(30.0))
+        Assert.That({ctl.currentPosition, frm.trkAudioPosition.Value}, [Is].EqualTo({29.99, 29990}).Within(0.000001))
         Click(frm.btnStarta)
         Assert.That(ctl.currentPosition, [Is].EqualTo(0.0))
         Click(frm.btnFastReviewa)
@@ -170,6 +170,10 @@ Public Class JobTests
         Dim strRealText As String = File.ReadAllText(Startup("AudioWASPtmp/RealText.rt"))
         Assert.That(strRealText, Does.Contain("<time begin=""00:00:02""/>"))
         Assert.That(File.ReadAllText(Startup("AudioWASPHtml/HtmlPreview/RealText.rt")), [Is].EqualTo(strRealText))
+        File.Delete(Startup("AudioWASPHtml/HtmlPreview/RealText.rt"))
+        Answer("Yes")
+        frm.chkRealRealTextSrc.Checked = False
+        Assert.That(File.ReadAllText(Startup("AudioWASPHtml/HtmlPreview/RealText.rt")), [Is].EqualTo(strRealText), "unticking the RealText source does not copy the captions to the preview")
     End Sub
 
     <Test>

@@ -134,4 +134,48 @@ Public Class RuleTests
         Assert.That(frm.rtxLyrics.Text, [Is].EqualTo(Words))
         Assert.That(Rows(), [Is].EqualTo({"1000|06|aa bb cc dd ee|Text  "}))
     End Sub
+
+    <Test>
+    Public Sub ATextBeforeTrailingSleepsTakesTheRestAndAnOutOfOrderSpanIsReported()
+        OpenProject(MakeWav(12), Words, "1000|12|Text  ", "2000|06|Text  ", "3000|09|Sleep", "4000|15|Sleep")
+        strAnswered.Clear()
+        Answer("OK")
+        Click(frm.btnCreateSmil)
+        Assert.That(strAnswered, [Is].EqualTo({"Error - Please email support@audiosync.example"}))
+        Assert.That(frm.rtxSami.Text, Does.Contain("<sync start=""2000"">").And.Contain(vbTab & "<p class=""encc"">aa bb cc dd ee" & vbCrLf))
+    End Sub
+
+    <Test>
+    Public Sub OpeningAProjectReplacesTheListReleasesItsFilesAndCancelKeepsTheList()
+        Dim strWav As String = MakeWav(12)
+        OpenProject(strWav, Words, "1000|01|Text  ")
+        OpenProject(strWav, Words, "2000|06|Text  ", "3000|09|Text  ")
+        Assert.That(Rows().Select(Function(r) r.Substring(0, 4)), [Is].EqualTo({"2000", "3000"}))
+        For Each strFile As String In {"song.wasp", "lyrics.txt"}
+            File.Open(Path.Combine(strDir, strFile), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Dispose()
+        Next
+        frm.lvwSyncView.Items(0).Remove()
+        Answer("Cancel")
+        frm.mnuOpenSync.PerformClick()
+        Assert.That(Rows().Length, [Is].EqualTo(1))
+    End Sub
+
+    <Test>
+    Public Sub GenerateWithAMissingAudioSourceStillWritesThePage()
+        frm.lbxChoosePlayer.SelectedIndex = 1
+        frm.txtRealAudioSrc.Text = Path.Combine(strDir, "gone.wav")
+        Click(frm.btnGenerateLocalHtml)
+        Assert.That(frm.rtxSmil.Text, Does.Contain("<audio src=""gone.wav"""))
+    End Sub
+
+    <Test>
+    Public Sub ASaveThatCannotBeWrittenSaysSo()
+        frm.lbxChoosePlayer.SelectedIndex = 1
+        For Each btn As Button In {frm.btnSaveHtml, frm.btnSaveSmil, frm.btnSaveRealText, frm.btnSaveSami, frm.btnSaveQuickTimeText, Nothing}
+            strAnswered.Clear()
+            Answer("Save", "/proc/wasp-denied")
+            If btn Is Nothing Then frm.mnuSaveSync.PerformClick() Else Click(btn)
+            Assert.That(strAnswered.SkipWhile(Function(t) Not t.StartsWith("Save ")).Count(), [Is].EqualTo(2), "no word of the failed save from " & If(btn Is Nothing, "the project save", btn.Name))
+        Next
+    End Sub
 End Class

@@ -17,6 +17,9 @@ Public MustInherit Class FormTest
     Public Sub OpenForm()
         strDir = Path.Combine(Path.GetTempPath(), "wasp-tests-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(strDir)
+        ' Mono's file dialog falls back to the desktop folder when the folder it was last in is gone,
+        ' and stops on a message when that is missing too.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         frm = New Global.WASP.WASP()
         frm.Show()
         Application.DoEvents()
