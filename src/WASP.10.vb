@@ -740,6 +740,7 @@ Partial Public Class WASP
                 file_path = Path.GetFullPath(dlgOpenLyrics.FileName.ToString)
 
                 rtxLyrics.Text = file_reader.ReadToEnd()
+                file_reader.Close()
 
                 txtLyricsFileName.Text = dlgOpenLyrics.FileName
                 ' TabPages(1) is the second tab, so this fails, and the failure is caught, if the

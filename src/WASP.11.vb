@@ -43,7 +43,7 @@ Partial Public Class WASP
                     Mid(rtxLyrics.Text, curPos + moveback, 1) = Microsoft.VisualBasic.vbLf Or _
                     Mid(rtxLyrics.Text, curPos + moveback, 1) = Microsoft.VisualBasic.vbFormFeed Or _
                     Mid(rtxLyrics.Text, curPos + moveback, 1) = Microsoft.VisualBasic.vbTab _
-                    Or curPos <= 1 Then
+                    Or curPos < 1 Then
                     spaceFound = True
                     ' For example, in "hello world" with the caret at 7, the space is found at
                     ' position 6 and the text from position 7, "world", is returned.

@@ -307,13 +307,13 @@ Partial Public Class WASP
     End Function
 
     ''' <summary>
-    ''' KeyDown fires for every key pressed while Shift or Ctrl is held, including auto-repeat and
-    ''' shifted letters, so each such key flips the mode again.
+    ''' Each press of Shift flips title mode and each press of Ctrl flips persisting titles (a held
+    ''' key's auto-repeat counts as presses); other keys typed while they are held leave the modes.
     ''' </summary>
     Private Sub rtxLyrics_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rtxLyrics.KeyDown
-        If e.Shift Then
+        If e.KeyCode = Keys.ShiftKey Then
             titleMode()
-        ElseIf e.Control Then
+        ElseIf e.KeyCode = Keys.ControlKey Then
             persistTitlesMode()
         End If
     End Sub
@@ -397,6 +397,7 @@ Partial Public Class WASP
         rtxLyrics.Focus()
         shiftDown = False
         persistTitles = False
+        chkPersistTitles.Checked = False
 
         rtxLyrics.BackColor = SystemColors.Window
         rtxLyrics.ForeColor = SystemColors.WindowText
@@ -708,10 +709,10 @@ Partial Public Class WASP
             chkRealCenter.Checked = True
             chkRealMaintainaspect.Checked = True
             chkRealWordWrap.Checked = True
-
+            returnVal = True
 
         Catch ex As Exception
-
+            MsgBox("We encountered an error: " & ex.Message)
         End Try
 
         Return returnVal

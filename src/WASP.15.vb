@@ -204,10 +204,10 @@ Partial Public Class WASP
 
             'Open lyrics file if need be
             strLineIn = strWaspOpenFileName.ReadLine
-            ' The first line holds "audio path|lyrics path". Each later line fills the list:
-            ' fields 0 and 1 go to columns 0 and 1, field 2 goes to column 3, and column 2 is
-            ' derived.
-            strSplitStuff = strLineIn.Split("|")
+            ' The first line holds "audio path|lyrics path"; an empty or missing field is an empty
+            ' name. Each later line fills the list: fields 0 and 1 go to columns 0 and 1, field 2
+            ' goes to column 3, and column 2 is derived.
+            strSplitStuff = (strLineIn & "|").Split("|")
             If File.Exists(strSplitStuff(0)) Then
                 wmpPlayer.settings.autoStart = False
                 wmpPlayer.URL = strSplitStuff(0)
@@ -292,7 +292,7 @@ Partial Public Class WASP
         Try
             Process.Start(processTarget, argument)
         Catch ex As Exception
-
+            MsgBox("We encountered an error: " & ex.Message)
         End Try
     End Sub
 

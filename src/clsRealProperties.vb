@@ -592,9 +592,8 @@ Public Class clsRealProperties
         Dim theHtml As New StringBuilder
 
         ' Adds a closing "/" unless theUrl already ends in "/" or "\", so "media" becomes
-        ' "media/". An empty theUrl gives Mid$ a start position of 0, which throws an exception. A
-        ' Nothing theUrl fails on .Length.
-        If Mid$(theUrl, theUrl.Length, 1) <> "/" And Mid$(theUrl, theUrl.Length, 1) <> "\" Then
+        ' "media/". An empty theUrl is left empty. A Nothing theUrl fails on .Length.
+        If theUrl.Length > 0 AndAlso (Mid$(theUrl, theUrl.Length, 1) <> "/" And Mid$(theUrl, theUrl.Length, 1) <> "\") Then
             theUrl = theUrl & "/"
         End If
 

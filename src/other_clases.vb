@@ -62,7 +62,7 @@ Public Class lvwItemsCollection
     Inherits CollectionBase
 
     Public Function add(ByVal newItem As lvwItemTmp) As Integer
-        List.Add(newItem)
+        Return List.Add(newItem)
     End Function
 
     ''' <summary>
