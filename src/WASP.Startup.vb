@@ -7,6 +7,7 @@ Imports System.ComponentModel
 Imports System.Environment
 Imports WMPLib
 Imports AxWMPLib
+Imports Microsoft.VisualBasic.CompilerServices
 
 
 Partial Public Class WASP

@@ -17,7 +17,7 @@ Imports System.ComponentModel
 
 
 ' ***************************************************
-' * File:        WASP.Form1.vb
+' * File:        WASP.Player.vb
 ' * Description: Main form for WASP software.
 ' ***************************************************
 
