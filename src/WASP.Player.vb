@@ -1,4 +1,4 @@
-Imports wmppia
+Imports Microsoft.MediaPlayer.Interop
 Imports System.Runtime.InteropServices.Marshal
 Imports System.Runtime.InteropServices
 Imports System.IO
@@ -145,7 +145,7 @@ Partial Public Class WASP
                 wmpPlayer.URL = dlgOpenAudio.FileName
                 wmpPlayer.newMedia(wmpPlayer.URL.ToString)
 
-                Do Until wmpPlayer.playState = 10
+                Do Until wmpPlayer.playState = WMPPlayState.wmppsReady
                 Loop
 
                 Dim newPlayer As Microsoft.MediaPlayer.Interop.IWMPMedia

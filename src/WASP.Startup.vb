@@ -5,8 +5,8 @@ Imports IO = System.IO
 Imports System.Reflection
 Imports System.ComponentModel
 Imports System.Environment
-Imports WMPLib
-Imports AxWMPLib
+Imports Microsoft.MediaPlayer.Interop
+Imports AxMicrosoft.MediaPlayer.Interop
 Imports Microsoft.VisualBasic.CompilerServices
 
 
