@@ -8,10 +8,6 @@ Partial Public Class WASP
     Inherits System.Windows.Forms.Form
 
 
-
-    'lvwItemsCollection class & sub class (lvwItemTmp)
-
-
     ''' <summary>
     ''' Set by the temp-file writers, and Nothing until the first write.
     ''' </summary>
@@ -224,7 +220,7 @@ Partial Public Class WASP
     ''' Rebuilds all three caption formats from the list and writes them to AudioWASPtmp, then
     ''' copies the RealText source into the HTML preview folder.
     ''' </summary>
-    Private Function createSmil() As String
+    Private Function createSync() As String
 
         rtxSyncView.Text = Microsoft.VisualBasic.vbCrLf & Microsoft.VisualBasic.vbCrLf & Microsoft.VisualBasic.vbTab & Microsoft.VisualBasic.vbTab & "Creating sync files now... Please wait..."
 
@@ -254,12 +250,12 @@ Partial Public Class WASP
         Return strMessage
     End Function
 
-    Private Sub btnCreateSmil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCreateSmil.Click
-        createSmil()
+    Private Sub btnCreateSync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCreateSync.Click
+        createSync()
     End Sub
 
     Private Sub btnCreateSync2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCreateSync2.Click
-        createSmil()
+        createSync()
     End Sub
 
     Private Sub populateLvwCollection()
@@ -294,13 +290,11 @@ Partial Public Class WASP
             lvwStorage.add(curItem)
         Next
 
-        Dim strQtText As String
+        Dim strTitleText As String
         Dim cnt As Integer = lvwStorage.count
-        ' The builder names don't match their output: qts becomes the SAMI file, rts the QuickTime
-        ' text and stb the RealText.
-        Dim stb As New StringBuilder
-        Dim rts As New StringBuilder
-        Dim qts As New StringBuilder
+        Dim realBody As New StringBuilder
+        Dim qtBody As New StringBuilder
+        Dim samiBody As New StringBuilder
 
         For i = 0 To cnt - 1
             Try
@@ -361,16 +355,16 @@ Partial Public Class WASP
 
             Dim typeBeginning As String = LCase(Mid(itemType, 1, 5)).ToString
 
-            ' Title entries emit no sync block of their own. Their text is kept in strQtText and
+            ' Title entries emit no sync block of their own. Their text is kept in strTitleText and
             ' shown as the header line of later entries. A type longer than six characters marks
             ' the title as persisting.
             If typeBeginning = "title" Then
                 Dim itemLength As Integer = itemType.Length
                 If itemLength > 6 Then
-                    strQtText = strAfterText.ToString
+                    strTitleText = strAfterText.ToString
                     partOfTitle = True
                 ElseIf itemLength <= 6 Then
-                    strQtText = strAfterText.ToString
+                    strTitleText = strAfterText.ToString
                     partOfTitle = False
                 End If
 
@@ -379,17 +373,17 @@ Partial Public Class WASP
 
                 ' SAMI start times are raw milliseconds, unlike the formatted times in the other
                 ' two formats.
-                qts.Append("<sync start=""" & lvwStorage(i).lvwTime & """>" & Microsoft.VisualBasic.vbCrLf)
+                samiBody.Append("<sync start=""" & lvwStorage(i).lvwTime & """>" & Microsoft.VisualBasic.vbCrLf)
 
-                rts.Append("[" & Mid(fnMs2Time(lvwStorage(i).lvwTime).ToString, 1, 12) & "]" & Microsoft.VisualBasic.vbCrLf)
+                qtBody.Append("[" & Mid(fnMs2Time(lvwStorage(i).lvwTime).ToString, 1, 12) & "]" & Microsoft.VisualBasic.vbCrLf)
 
 
-                stb.Append("<time begin=""" & Mid(fnMs2Time(lvwStorage(i).lvwTime).ToString, 1, 11) & """/><clear/>" & Microsoft.VisualBasic.vbCrLf)
+                realBody.Append("<time begin=""" & Mid(fnMs2Time(lvwStorage(i).lvwTime).ToString, 1, 11) & """/><clear/>" & Microsoft.VisualBasic.vbCrLf)
                 ' The header paragraph carries id "source" so the SAMI #source style (yellow,
                 ' left-aligned) applies. Body paragraphs carry only the encc class.
-                qts.Append(vbTab & "<p class=""encc"" id=""source"">")
-                rts.Append("{justify:left}")
-                stb.Append("<font size=""" & rpRealUse.intTitleSize.ToString & """ face=""" & rpRealUse.strTitleFontFace.ToString & """ color=""" & rpRealUse.strTitleColor.ToString & """>")
+                samiBody.Append(vbTab & "<p class=""encc"" id=""source"">")
+                qtBody.Append("{justify:left}")
+                realBody.Append("<font size=""" & rpRealUse.intTitleSize.ToString & """ face=""" & rpRealUse.strTitleFontFace.ToString & """ color=""" & rpRealUse.strTitleColor.ToString & """>")
                 ' The first entry never gets a header line, because there is no previous type to
                 ' check.
                 If i > 0 Then
@@ -403,15 +397,15 @@ Partial Public Class WASP
 
                             Dim typeLength As Integer = itemType.Length
                             If typeLength > 6 Then
-                                qts.Append(fnCrLf2Html(strQtText) & Microsoft.VisualBasic.vbCrLf)
-                                rts.Append(fnRemoveWhiteSpace(strQtText) & Microsoft.VisualBasic.vbCrLf)
-                                stb.Append(fnRemoveWhiteSpace(strQtText) & "<br>" & Microsoft.VisualBasic.vbCrLf)
+                                samiBody.Append(fnCrLf2Html(strTitleText) & Microsoft.VisualBasic.vbCrLf)
+                                qtBody.Append(fnRemoveWhiteSpace(strTitleText) & Microsoft.VisualBasic.vbCrLf)
+                                realBody.Append(fnRemoveWhiteSpace(strTitleText) & "<br>" & Microsoft.VisualBasic.vbCrLf)
                             ElseIf typeLength > 6 Then
 
                             Else
-                                qts.Append("&nbsp; " & Microsoft.VisualBasic.vbCrLf)
-                                rts.Append(" " & Microsoft.VisualBasic.vbCrLf)
-                                stb.Append("<br> " & Microsoft.VisualBasic.vbCrLf)
+                                samiBody.Append("&nbsp; " & Microsoft.VisualBasic.vbCrLf)
+                                qtBody.Append(" " & Microsoft.VisualBasic.vbCrLf)
+                                realBody.Append("<br> " & Microsoft.VisualBasic.vbCrLf)
                             End If
                         Else
 
@@ -422,66 +416,66 @@ Partial Public Class WASP
                         ' A non-persisting title shows only on the entry straight after it. Later
                         ' entries get a blank header.
                         If LCase(Mid(strPreviousType, 1, 5)) = "title" Then
-                            qts.Append(fnCrLf2Html(strQtText) & Microsoft.VisualBasic.vbCrLf)
-                            rts.Append(fnRemoveWhiteSpace(strQtText) & Microsoft.VisualBasic.vbCrLf)
-                            stb.Append(fnRemoveWhiteSpace(strQtText) & "<br>" & Microsoft.VisualBasic.vbCrLf)
+                            samiBody.Append(fnCrLf2Html(strTitleText) & Microsoft.VisualBasic.vbCrLf)
+                            qtBody.Append(fnRemoveWhiteSpace(strTitleText) & Microsoft.VisualBasic.vbCrLf)
+                            realBody.Append(fnRemoveWhiteSpace(strTitleText) & "<br>" & Microsoft.VisualBasic.vbCrLf)
                         Else
-                            qts.Append("&nbsp;" & Microsoft.VisualBasic.vbCrLf)
-                            rts.Append(" " & Microsoft.VisualBasic.vbCrLf)
-                            stb.Append("<br> " & Microsoft.VisualBasic.vbCrLf)
+                            samiBody.Append("&nbsp;" & Microsoft.VisualBasic.vbCrLf)
+                            qtBody.Append(" " & Microsoft.VisualBasic.vbCrLf)
+                            realBody.Append("<br> " & Microsoft.VisualBasic.vbCrLf)
                         End If
 
                     End If
                 End If
 
 
-                qts.Append(vbTab & "</p>" & Microsoft.VisualBasic.vbCrLf)
-                stb.Append("</font>" & Microsoft.VisualBasic.vbCrLf)
+                samiBody.Append(vbTab & "</p>" & Microsoft.VisualBasic.vbCrLf)
+                realBody.Append("</font>" & Microsoft.VisualBasic.vbCrLf)
 
-                qts.Append(vbTab & "<p class=""encc"">")
-                rts.Append("{justify:center}")
-                stb.Append("<center>")
+                samiBody.Append(vbTab & "<p class=""encc"">")
+                qtBody.Append("{justify:center}")
+                realBody.Append("<center>")
                 If LCase(Mid(itemType, 1, 4)) = "text" Then
-                    qts.Append(fnCrLf2Html(strAfterText) & Microsoft.VisualBasic.vbCrLf)
-                    rts.Append(fnRemoveWhiteSpace(strAfterText) & Microsoft.VisualBasic.vbCrLf)
-                    stb.Append(fnRemoveWhiteSpace(strAfterText) & Microsoft.VisualBasic.vbCrLf)
+                    samiBody.Append(fnCrLf2Html(strAfterText) & Microsoft.VisualBasic.vbCrLf)
+                    qtBody.Append(fnRemoveWhiteSpace(strAfterText) & Microsoft.VisualBasic.vbCrLf)
+                    realBody.Append(fnRemoveWhiteSpace(strAfterText) & Microsoft.VisualBasic.vbCrLf)
                 ElseIf LCase(Mid(itemType, 1, 4)) = "slee" Then
 
-                    qts.Append("&nbsp; " & Microsoft.VisualBasic.vbCrLf)
-                    rts.Append(" " & Microsoft.VisualBasic.vbCrLf)
-                    stb.Append(" " & Microsoft.VisualBasic.vbCrLf)
+                    samiBody.Append("&nbsp; " & Microsoft.VisualBasic.vbCrLf)
+                    qtBody.Append(" " & Microsoft.VisualBasic.vbCrLf)
+                    realBody.Append(" " & Microsoft.VisualBasic.vbCrLf)
                 End If
 
-                qts.Append(vbTab & "</p>" & Microsoft.VisualBasic.vbCrLf)
-                rts.Append("")
-                stb.Append("</center><br>" & Microsoft.VisualBasic.vbCrLf)
+                samiBody.Append(vbTab & "</p>" & Microsoft.VisualBasic.vbCrLf)
+                qtBody.Append("")
+                realBody.Append("</center><br>" & Microsoft.VisualBasic.vbCrLf)
 
 
-                qts.Append("</sync>" & Microsoft.VisualBasic.vbCrLf & Microsoft.VisualBasic.vbCrLf)
+                samiBody.Append("</sync>" & Microsoft.VisualBasic.vbCrLf & Microsoft.VisualBasic.vbCrLf)
 
             End If
 
         Next i
 
         ' The preview shows the SAMI body only, without its header and footer.
-        rtxSyncView.Text = qts.ToString
-        rtxSami.Text = fnSamiHeader() & qts.ToString & fnSamiFooter()
-        rtxQuickTimeText.Text = fnQuickTimeTextHeader() & rts.ToString() & fnQuickTimeTextFooter()
-        rtxRealText.Text = fnSmilRealTextHeader() & stb.ToString & fnSmilRealTextFooter()
+        rtxSyncView.Text = samiBody.ToString
+        rtxSami.Text = fnSamiHeader() & samiBody.ToString & fnSamiFooter()
+        rtxQuickTimeText.Text = fnQuickTimeTextHeader() & qtBody.ToString() & fnQuickTimeTextFooter()
+        rtxRealText.Text = fnSmilRealTextHeader() & realBody.ToString & fnSmilRealTextFooter()
 
         ' Each builder gets a fresh header, and fnSmilRealTextHeader reads the player again on
         ' every call.
-        fnWriteTempSami(fnSamiHeader() & qts.ToString & fnSamiFooter())
+        fnWriteTempSami(fnSamiHeader() & samiBody.ToString & fnSamiFooter())
 
 
-        fnWriteTempQuickTimeText(fnQuickTimeTextHeader() & rts.ToString & fnQuickTimeTextFooter())
+        fnWriteTempQuickTimeText(fnQuickTimeTextHeader() & qtBody.ToString & fnQuickTimeTextFooter())
 
 
-        fnWriteTempSmilRealText(fnSmilRealTextHeader() & stb.ToString & fnSmilRealTextFooter())
+        fnWriteTempSmilRealText(fnSmilRealTextHeader() & realBody.ToString & fnSmilRealTextFooter())
 
-        qts = Nothing
-        rts = Nothing
-        stb = Nothing
+        samiBody = Nothing
+        qtBody = Nothing
+        realBody = Nothing
 
     End Sub
 
@@ -520,9 +514,9 @@ Partial Public Class WASP
         If File.Exists(Application.StartupPath & "\AudioWASPtmp\RealText.rt") Then
             File.Delete(Application.StartupPath & "\AudioWASPtmp\RealText.rt")
         End If
-        waspQuickTimeTextTmpFile = Application.StartupPath & "\AudioWASPtmp\RealText.rt"
+        waspSmilRealTextTmpFile = Application.StartupPath & "\AudioWASPtmp\RealText.rt"
 
-        Dim objWriter As New System.IO.StreamWriter(waspQuickTimeTextTmpFile)
+        Dim objWriter As New System.IO.StreamWriter(waspSmilRealTextTmpFile)
         objWriter.Write(strSmilRealText)
         objWriter.Flush()
         objWriter.Close()

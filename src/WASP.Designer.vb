@@ -53,7 +53,7 @@ Partial Public Class WASP
         Me.tabWorkSpace = New System.Windows.Forms.TabControl
         Me.tb2AudioSync = New System.Windows.Forms.TabPage
         Me.chkPersistTitles = New System.Windows.Forms.CheckBox
-        Me.btnCreateSmil = New System.Windows.Forms.Button
+        Me.btnCreateSync = New System.Windows.Forms.Button
         Me.gbxLyricsControl = New System.Windows.Forms.GroupBox
         Me.btnPersistTitles = New System.Windows.Forms.Button
         Me.btnTitleMode = New System.Windows.Forms.Button
@@ -688,7 +688,7 @@ Partial Public Class WASP
         '
         Me.tb2AudioSync.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tb2AudioSync.Controls.Add(Me.chkPersistTitles)
-        Me.tb2AudioSync.Controls.Add(Me.btnCreateSmil)
+        Me.tb2AudioSync.Controls.Add(Me.btnCreateSync)
         Me.tb2AudioSync.Controls.Add(Me.gbxLyricsControl)
         Me.tb2AudioSync.Controls.Add(Me.btnListToggleDeSelectAll)
         Me.tb2AudioSync.Controls.Add(Me.btnListClearSelected)
@@ -717,15 +717,15 @@ Partial Public Class WASP
         Me.chkPersistTitles.TabIndex = 20
         Me.chkPersistTitles.Text = "Persist Titles"
         '
-        'btnCreateSmil
+        'btnCreateSync
         '
-        Me.btnCreateSmil.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnCreateSmil.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnCreateSmil.Location = New System.Drawing.Point(598, 96)
-        Me.btnCreateSmil.Name = "btnCreateSmil"
-        Me.btnCreateSmil.Size = New System.Drawing.Size(80, 23)
-        Me.btnCreateSmil.TabIndex = 19
-        Me.btnCreateSmil.Text = "Create Sync"
+        Me.btnCreateSync.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnCreateSync.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnCreateSync.Location = New System.Drawing.Point(598, 96)
+        Me.btnCreateSync.Name = "btnCreateSync"
+        Me.btnCreateSync.Size = New System.Drawing.Size(80, 23)
+        Me.btnCreateSync.TabIndex = 19
+        Me.btnCreateSync.Text = "Create Sync"
         '
         'gbxLyricsControl
         '

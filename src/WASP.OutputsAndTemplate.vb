@@ -16,20 +16,20 @@ Partial Public Class WASP
     ''' was appended before the failure is still returned.
     ''' </summary>
     Private Function fnQuickTimeTextFooter() As String
-        Dim TagString As New StringBuilder
+        Dim qtFoot As New StringBuilder
         Dim fTagString As String
 
         Try
 
-            TagString.Append(vbCrLf & "[")
+            qtFoot.Append(vbCrLf & "[")
             ' duration is in seconds, and times 1000 gives milliseconds for fnMs2Time.
             ' TimeSpan.ToString gives hh:mm:ss plus seven fractional digits, and the first 12
             ' characters keep millisecond precision. For 83.5 seconds, "00:01:23.5000000" becomes
             ' "00:01:23.500". A whole-second duration prints only "00:01:23", and Mid then returns
             ' those 8 characters.
-            TagString.Append(Mid(fnMs2Time(wmpPlayer.currentMedia.duration * 1000).ToString, 1, 12))
-            TagString.Append("]")
-            TagString.Append(vbCrLf)
+            qtFoot.Append(Mid(fnMs2Time(wmpPlayer.currentMedia.duration * 1000).ToString, 1, 12))
+            qtFoot.Append("]")
+            qtFoot.Append(vbCrLf)
 
 
         Catch ex As Exception
@@ -38,7 +38,7 @@ Partial Public Class WASP
             "No work has been done.", "QuickTime text sync generation failed...", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
         End Try
 
-        Return TagString.ToString
+        Return qtFoot.ToString
     End Function
 
     Private Function fnCrLf2Html(ByVal theStr As String) As String
@@ -86,10 +86,10 @@ Partial Public Class WASP
             Dim pattern1 As String = vbCrLf
             Dim pattern2 As String = vbLf
             Dim pattern3 As String = vbCr
-            Dim WordWrapOff As String = " "
+            Dim strSpace As String = " "
 
             'strip leading
-            While Mid(theStr, 1, 1) = WordWrapOff Or _
+            While Mid(theStr, 1, 1) = strSpace Or _
                   Mid(theStr, 1, 1) = pattern1 Or _
                   Mid(theStr, 1, 1) = pattern2 Or _
                   Mid(theStr, 1, 1) = pattern3
@@ -97,7 +97,7 @@ Partial Public Class WASP
             End While
 
             'strip trailing
-            While theStr.Length > 0 AndAlso (Mid(theStr, theStr.Length, 1) = WordWrapOff Or _
+            While theStr.Length > 0 AndAlso (Mid(theStr, theStr.Length, 1) = strSpace Or _
                 Mid(theStr, theStr.Length, 1) = pattern1 Or _
                 Mid(theStr, theStr.Length, 1) = pattern2 Or _
                 Mid(theStr, theStr.Length, 1) = pattern3)
@@ -334,45 +334,44 @@ Partial Public Class WASP
 
         If chkSyncText.Checked = False Then
 
-            Dim strCurrentTime As String
-            Dim wordOffset1, wordOffset2 As String
+            Dim strCurrentTime, strWordStart As String
 
             Dim strCurrentWordStart As String
             Dim lvi As ListViewItem
-            Dim astrSubject(4) As String
+            Dim astrRow(4) As String
 
             lvi = New ListViewItem
             ' currentPosition is in seconds. CInt of the millisecond value rounds halves to even.
-            wordOffset1 = CInt(wmpPlayer.Ctlcontrols.currentPosition * 1000).ToString
+            strCurrentTime = CInt(wmpPlayer.Ctlcontrols.currentPosition * 1000).ToString
 
-            wordOffset2 = rtxLyrics.SelectionStart.ToString
-            wordOffset2 = getWordStartForList(wordOffset2)
-            strCurrentWordStart = getFollowingTextForList(wordOffset2, 50)
+            strWordStart = rtxLyrics.SelectionStart.ToString
+            strWordStart = getWordStartForList(strWordStart)
+            strCurrentWordStart = getFollowingTextForList(strWordStart, 50)
 
             ' Pads the position with leading zeros to as many digits as audioDuration has, so that
             ' comparing list entries as text gives the same order as comparing them as numbers.
             ' For example, if audioDuration has six digits, a position of 9.5 seconds becomes 9500
             ' and then "009500".
-            While wordOffset1.ToString.Length < audioDuration.ToString.Length
+            While strCurrentTime.ToString.Length < audioDuration.ToString.Length
 
-                If wordOffset1.ToString.Length < audioDuration.ToString.Length Then
-                    wordOffset1 = "0" & wordOffset1
+                If strCurrentTime.ToString.Length < audioDuration.ToString.Length Then
+                    strCurrentTime = "0" & strCurrentTime
                 End If
 
             End While
 
             ' The text offset is padded the same way, to the digit count of the lyrics length.
             ' With 1234 characters, offset 57 becomes "0057".
-            While wordOffset2.ToString.Length < rtxLyrics.TextLength.ToString.Length
-                wordOffset2 = "0" & wordOffset2
+            While strWordStart.ToString.Length < rtxLyrics.TextLength.ToString.Length
+                strWordStart = "0" & strWordStart
             End While
 
-            astrSubject(0) = wordOffset1.ToString
-            astrSubject(1) = wordOffset2.ToString
-            astrSubject(2) = " "
-            astrSubject(3) = "Sleep"
+            astrRow(0) = strCurrentTime.ToString
+            astrRow(1) = strWordStart.ToString
+            astrRow(2) = " "
+            astrRow(3) = "Sleep"
 
-            lvi = New ListViewItem(astrSubject)
+            lvi = New ListViewItem(astrRow)
             lvwSyncView.Items.Add(lvi)
 
 
@@ -459,7 +458,7 @@ Partial Public Class WASP
         ' fnInitializeRealProperties copies them into the controls.
         If lbxChoosePlayer.SelectedIndex = 1 Then
             'realplayer
-            fnInititalizeReal01()
+            fnInitializeReal01()
             fnInitializeRealProperties()
 
             axbChoosePlayerPreview.Navigate(Application.StartupPath.ToString & "\AudioWASPHtml\RealPlayer\RealPlayerTemplate01.htm")
@@ -472,7 +471,7 @@ Partial Public Class WASP
     ''' default uses RealText.rt under AudioWASPtmp, and the record in use gets
     ''' AudioWASPRealTextFile.rt under HtmlPreview. Returns True only if every assignment completes.
     ''' </summary>
-    Private Function fnInititalizeReal01() As Boolean
+    Private Function fnInitializeReal01() As Boolean
 
         Dim returnVal As Boolean = False
         Try
@@ -806,7 +805,7 @@ Partial Public Class WASP
     ''' whole number, and Math.Round sends halves to even, so 120.5 becomes 120. Negatives are
     ''' raised to 0.
     ''' </summary>
-    Private Sub c1nudRealWidth_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c1nudRealWidth.LostFocus
+    Private Sub c1nudRealWidth_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c1nudRealWidth.LostFocus
 
         c1nudRealWidth.Value = Math.Round(c1nudRealWidth.Value)
         If c1nudRealWidth.Value < 0 Then

@@ -115,12 +115,12 @@ Partial Public Class WASP
 
             Dim filename As String = dlgSaveSync.FileName
 
-            Dim audio_file As New StreamWriter(filename)
+            Dim sync_file As New StreamWriter(filename)
             ' The content already ends with vbNewLine, so WriteLine leaves the file ending in an
             ' empty line.
-            audio_file.WriteLine(content.ToString)
-            audio_file.Flush()
-            audio_file.Close()
+            sync_file.WriteLine(content.ToString)
+            sync_file.Flush()
+            sync_file.Close()
             ' The form title shows the path of the last saved sync file.
             Me.Text = filename
 
@@ -148,12 +148,12 @@ Partial Public Class WASP
                 Do Until wmpPlayer.playState = WMPPlayState.wmppsReady
                 Loop
 
-                Dim newPlayer As Microsoft.MediaPlayer.Interop.IWMPMedia
+                Dim wmpTempMedia As Microsoft.MediaPlayer.Interop.IWMPMedia
                 Dim dur As Double
 
-                newPlayer = wmpPlayer.newMedia(dlgOpenAudio.FileName)
-                dur = newPlayer.duration
-                wmpPlayer.currentMedia = newPlayer
+                wmpTempMedia = wmpPlayer.newMedia(dlgOpenAudio.FileName)
+                dur = wmpTempMedia.duration
+                wmpPlayer.currentMedia = wmpTempMedia
 
                 ' audioDuration is kept in milliseconds. For example, 183.5 s gives 183500. The
                 ' seek bar and the zero padding of recorded times both depend on this unit.
@@ -768,11 +768,11 @@ Partial Public Class WASP
         ' in both cases.
         If chkSyncText.Checked = False Then
 
-            Dim aryB(4) As String
+            Dim astrRow(4) As String
             Dim lbwLine As New ListViewItem
             Dim stringTime, stringFollow As String
             Dim stringStartPos As String
-            Dim spaceKeys As String
+            Dim strType As String
 
             ' The current position in milliseconds, rounded by CInt.
             stringTime = CInt(1000 * wmpPlayer.Ctlcontrols.currentPosition).ToString
@@ -793,30 +793,30 @@ Partial Public Class WASP
                 stringStartPos = "0" + stringStartPos
             End While
 
-            aryB(0) = stringTime.ToString
-            aryB(1) = stringStartPos.ToString
-            aryB(2) = stringFollow.ToString
+            astrRow(0) = stringTime.ToString
+            astrRow(1) = stringStartPos.ToString
+            astrRow(2) = stringFollow.ToString
 
             ' Shift marks a title and zSleep marks a sleep. Both together give "Error ". The
             ' labels are six characters wide so the persist marker lines up.
             If shiftDown = False And zSleep = False Then
-                spaceKeys = "Text  "
+                strType = "Text  "
             ElseIf shiftDown = True And zSleep = False Then
-                spaceKeys = "Title "
+                strType = "Title "
             ElseIf shiftDown = False And zSleep = True Then
-                spaceKeys = "Sleep "
+                strType = "Sleep "
             Else
-                spaceKeys = "Error "
+                strType = "Error "
             End If
 
             If persistTitles = True Then
-                spaceKeys = spaceKeys + "[ Persisting Titles... ]"
+                strType = strType + "[ Persisting Titles... ]"
             End If
 
 
-            aryB(3) = spaceKeys
+            astrRow(3) = strType
 
-            lbwLine = New ListViewItem(aryB)
+            lbwLine = New ListViewItem(astrRow)
 
             lvwSyncView.Items.Add(lbwLine)
 

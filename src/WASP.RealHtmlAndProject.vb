@@ -197,26 +197,26 @@ Partial Public Class WASP
     Private Sub mnuOpenSync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpenSync.Click
 
         If dlgOpenWasp.ShowDialog() = DialogResult.OK AndAlso File.Exists(dlgOpenWasp.FileName) Then
-            Dim strWaspOpenFileName As System.IO.StreamReader = File.OpenText(dlgOpenWasp.FileName)
+            Dim fsWaspFile As System.IO.StreamReader = File.OpenText(dlgOpenWasp.FileName)
             Dim strWaspFileName As String = Path.GetFullPath(dlgOpenWasp.FileName.ToString)
-            Dim strSplitStuff(3) As String 'Initializing this to prevent error of the array being zero... doesn't seem to matter in code though.
+            Dim strFields(3) As String 'Initializing this to prevent error of the array being zero... doesn't seem to matter in code though.
             Dim strLineIn As String
 
             'Open lyrics file if need be
-            strLineIn = strWaspOpenFileName.ReadLine
+            strLineIn = fsWaspFile.ReadLine
             ' The first line holds "audio path|lyrics path"; an empty or missing field is an empty
             ' name. Each later line fills the list: fields 0 and 1 go to columns 0 and 1, field 2
             ' goes to column 3, and column 2 is derived.
-            strSplitStuff = (strLineIn & "|").Split("|")
-            If File.Exists(strSplitStuff(0)) Then
+            strFields = (strLineIn & "|").Split("|")
+            If File.Exists(strFields(0)) Then
                 wmpPlayer.settings.autoStart = False
-                wmpPlayer.URL = strSplitStuff(0)
+                wmpPlayer.URL = strFields(0)
                 wmpPlayer.newMedia(wmpPlayer.URL.ToString)
                 ' Spins on the UI thread until the player reports ready; nothing else in this
                 ' handler runs before that.
                 Do
                 Loop Until wmpPlayer.playState = WMPPlayState.wmppsReady
-                Dim wmpTempMedia As IWMPMedia = wmpPlayer.newMedia(strSplitStuff(0))
+                Dim wmpTempMedia As IWMPMedia = wmpPlayer.newMedia(strFields(0))
                 Dim dblTempDuration As Double = wmpTempMedia.duration
                 wmpPlayer.currentMedia = wmpTempMedia
                 ' Duration is in seconds and is stored as milliseconds, e.g. 183.5 s becomes
@@ -224,7 +224,7 @@ Partial Public Class WASP
                 audioDuration = CType(wmpPlayer.currentMedia.duration * 1000, Integer)
                 lblAudioDuration2.Text = wmpPlayer.currentMedia.durationString
                 initPlayer()
-                txtAudioFile.Text = strSplitStuff(0)
+                txtAudioFile.Text = strFields(0)
             Else
                 MessageBox.Show("The Audio file no longer exists. You will have to locate it and open it manually." + Chr(13) + Chr(10) + _
                 "This could be because you are not working on the same computer or the file has been erased or renamed...", "Audio File Does Not Exist", _
@@ -232,12 +232,12 @@ Partial Public Class WASP
                 MessageBoxIcon.Error, _
                 MessageBoxDefaultButton.Button1)
             End If
-            If File.Exists(strSplitStuff(1)) Then
-                Dim strLyricsFileName As System.IO.StreamReader = File.OpenText(strSplitStuff(1))
-                Dim strLyricsFileFullPath As String = Path.GetFullPath(strSplitStuff(1))
-                rtxLyrics.Text = strLyricsFileName.ReadToEnd
-                strLyricsFileName.Close()
-                txtLyricsFileName.Text = strSplitStuff(1)
+            If File.Exists(strFields(1)) Then
+                Dim fsLyricsFile As System.IO.StreamReader = File.OpenText(strFields(1))
+                Dim strLyricsFileFullPath As String = Path.GetFullPath(strFields(1))
+                rtxLyrics.Text = fsLyricsFile.ReadToEnd
+                fsLyricsFile.Close()
+                txtLyricsFileName.Text = strFields(1)
                 rtxLyrics.Focus()
             Else
                 MessageBox.Show("The lyrics/text file no longer exists. You will have to locate it and open it manually." + Chr(13) + Chr(10) + _
@@ -249,30 +249,30 @@ Partial Public Class WASP
             Dim oneListItem As New ListViewItem
             ' Five slots; columns 0 to 3 are filled and slot 4 stays Nothing.
             Dim strOneItem(4) As String
-            strLineIn = strWaspOpenFileName.ReadLine
+            strLineIn = fsWaspFile.ReadLine
             lvwSyncView.Items.Clear()
             ' ReadLine returns Nothing at end of file, and VB treats Nothing as equal to "", so
             ' the loop stops at end of file or at the first empty line. A line with fewer than
             ' three "|" fields throws here.
             Do While strLineIn <> ""
-                strSplitStuff = strLineIn.Split("|")
-                strOneItem(0) = strSplitStuff(0)
-                strOneItem(1) = strSplitStuff(1)
-                strOneItem(3) = strSplitStuff(2)
+                strFields = strLineIn.Split("|")
+                strOneItem(0) = strFields(0)
+                strOneItem(1) = strFields(1)
+                strOneItem(3) = strFields(2)
                 ' InStr is 1-based and returns 0 when not found, and CompareMethod.Text makes it
                 ' case-insensitive. Only a third field with "leep" starting at its second
                 ' character gets a blank text column. Every other row gets up to 50 characters of
                 ' following text.
                 If CType(LCase(CType(InStr(1, strOneItem(3), "leep", CompareMethod.Text), String)), Double) <> 2 Then
-                    strOneItem(2) = getFollowingTextForList(strSplitStuff(1), 50)
+                    strOneItem(2) = getFollowingTextForList(strFields(1), 50)
                 Else
                     strOneItem(2) = " "
                 End If
                 oneListItem = New ListViewItem(strOneItem)
                 lvwSyncView.Items.Add(oneListItem)
-                strLineIn = strWaspOpenFileName.ReadLine
+                strLineIn = fsWaspFile.ReadLine
             Loop
-            strWaspOpenFileName.Close()
+            fsWaspFile.Close()
         End If
     End Sub
 

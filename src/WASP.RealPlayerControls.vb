@@ -135,7 +135,7 @@ Partial Public Class WASP
     ''' Math.Round on a Decimal rounds halves to even: 2.5 gives 2 and 3.5 gives 4. Rounding happens
     ''' before the clamp, so -1.6 becomes -2 and then 0.
     ''' </summary>
-    Private Sub c1nudRealTitleSize_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealTitleSize.LostFocus
+    Private Sub c1nudRealTitleSize_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealTitleSize.LostFocus
         Me.c1nudRealTitleSize.Value = Math.Round(Me.c1nudRealTitleSize.Value)
         If Me.c1nudRealTitleSize.Value < 0 Then
             Me.c1nudRealTitleSize.Value = 0
@@ -163,7 +163,7 @@ Partial Public Class WASP
         End If
     End Sub
 
-    Private Sub c1nudRealTextSize_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealTextSize.LostFocus
+    Private Sub c1nudRealTextSize_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealTextSize.LostFocus
         Me.c1nudRealTextSize.Value = Math.Round(Me.c1nudRealTextSize.Value)
         If Me.c1nudRealTextSize.Value < 0 Then
             Me.c1nudRealTextSize.Value = 0
@@ -487,7 +487,7 @@ Partial Public Class WASP
     ''' <summary>
     ''' The same rounding and clamping as the size fields. A loop count below zero is stored as 0.
     ''' </summary>
-    Private Sub c1nudRealNumLoop_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealNumLoop.LostFocus
+    Private Sub c1nudRealNumLoop_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealNumLoop.LostFocus
         Me.c1nudRealNumLoop.Value = Math.Round(Me.c1nudRealNumLoop.Value)
         If Me.c1nudRealNumLoop.Value < 0 Then
             Me.c1nudRealNumLoop.Value = 0

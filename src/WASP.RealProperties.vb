@@ -7,7 +7,7 @@ Partial Public Class WASP
     ''' This runs on LostFocus, not on every value change. The records only follow the control once
     ''' the user leaves it.
     ''' </summary>
-    Private Sub c1nudRealHeight_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealHeight.LostFocus
+    Private Sub c1nudRealHeight_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealHeight.LostFocus
         ' Rounding comes before the zero check and before CInt. Math.Round sends a midpoint to the
         ' even whole number, so 2.5 becomes 2 and 3.5 becomes 4.
         Me.c1nudRealHeight.Value = Math.Round(Me.c1nudRealHeight.Value)
@@ -126,7 +126,7 @@ Partial Public Class WASP
     ''' This is the same rounding and zero floor as the height. For example, 12.6 becomes 13 and
     ''' -0.4 becomes 0.
     ''' </summary>
-    Private Sub c1nudRealWidthAudioRegion_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealWidthAudioRegion.LostFocus
+    Private Sub c1nudRealWidthAudioRegion_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealWidthAudioRegion.LostFocus
         Me.c1nudRealWidthAudioRegion.Value = Math.Round(Me.c1nudRealWidthAudioRegion.Value)
 
         If Me.c1nudRealWidthAudioRegion.Value < 0 Then
@@ -162,7 +162,7 @@ Partial Public Class WASP
 
     End Sub
 
-    Private Sub c1nudRealHeightAudioRegion_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealHeightAudioRegion.LostFocus
+    Private Sub c1nudRealHeightAudioRegion_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealHeightAudioRegion.LostFocus
         Me.c1nudRealHeightAudioRegion.Value = Math.Round(Me.c1nudRealHeightAudioRegion.Value)
 
         If Me.c1nudRealHeightAudioRegion.Value < 0 Then
@@ -197,7 +197,7 @@ Partial Public Class WASP
 
     End Sub
 
-    Private Sub c1nudRealTopCaptionMargin_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealTopCaptionMargin.LostFocus
+    Private Sub c1nudRealTopCaptionMargin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealTopCaptionMargin.LostFocus
         Me.c1nudRealTopCaptionMargin.Value = Math.Round(Me.c1nudRealTopCaptionMargin.Value)
 
         If Me.c1nudRealTopCaptionMargin.Value < 0 Then
@@ -229,7 +229,7 @@ Partial Public Class WASP
 
     End Sub
 
-    Private Sub c1nudRealLeftCaptionMargin_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealLeftCaptionMargin.LostFocus
+    Private Sub c1nudRealLeftCaptionMargin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealLeftCaptionMargin.LostFocus
         Me.c1nudRealLeftCaptionMargin.Value = Math.Round(Me.c1nudRealLeftCaptionMargin.Value)
 
         If Me.c1nudRealLeftCaptionMargin.Value < 0 Then
@@ -259,7 +259,7 @@ Partial Public Class WASP
         End If
     End Sub
 
-    Private Sub c1nudRealTopAudioMargin_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealTopAudioMargin.LostFocus
+    Private Sub c1nudRealTopAudioMargin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealTopAudioMargin.LostFocus
         Me.c1nudRealTopAudioMargin.Value = Math.Round(Me.c1nudRealTopAudioMargin.Value)
 
         If Me.c1nudRealTopAudioMargin.Value < 0 Then
@@ -290,7 +290,7 @@ Partial Public Class WASP
 
     End Sub
 
-    Private Sub c1nudRealLeftAudioMargin_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealLeftAudioMargin.LostFocus
+    Private Sub c1nudRealLeftAudioMargin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealLeftAudioMargin.LostFocus
         Me.c1nudRealLeftAudioMargin.Value = Math.Round(Me.c1nudRealLeftAudioMargin.Value)
 
         If Me.c1nudRealLeftAudioMargin.Value < 0 Then
@@ -326,7 +326,7 @@ Partial Public Class WASP
 
     End Sub
 
-    Private Sub c1nudRealHeightCaptionRegion_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealHeightCaptionRegion.LostFocus
+    Private Sub c1nudRealHeightCaptionRegion_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealHeightCaptionRegion.LostFocus
         Me.c1nudRealHeightCaptionRegion.Value = Math.Round(Me.c1nudRealHeightCaptionRegion.Value)
 
         If Me.c1nudRealHeightCaptionRegion.Value < 0 Then
@@ -359,7 +359,7 @@ Partial Public Class WASP
 
     End Sub
 
-    Private Sub c1nudRealWidthCaptionRegion_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealWidthCaptionRegion.LostFocus
+    Private Sub c1nudRealWidthCaptionRegion_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1nudRealWidthCaptionRegion.LostFocus
         Me.c1nudRealWidthCaptionRegion.Value = Math.Round(Me.c1nudRealWidthCaptionRegion.Value)
 
         If Me.c1nudRealWidthCaptionRegion.Value < 0 Then

@@ -53,7 +53,7 @@ Partial Public Class WASP
 	Friend WithEvents btnMinus2b As System.Windows.Forms.Button
 	Friend WithEvents btnMinus10b As System.Windows.Forms.Button
     Friend WithEvents dlgOpenAudio As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents btnCreateSmil As System.Windows.Forms.Button
+    Friend WithEvents btnCreateSync As System.Windows.Forms.Button
 	Friend WithEvents ttpDescription As System.Windows.Forms.ToolTip
 	Friend WithEvents btnFastCueb As System.Windows.Forms.Button
 	Friend WithEvents mnuOpenLyrics As System.Windows.Forms.MenuItem

@@ -553,35 +553,35 @@ Public Class clsRealProperties
     ''' parallel, and the source paths are written exactly as stored.
     ''' </summary>
     Function fnSmil01() As String
-        Dim theHtml As New StringBuilder
+        Dim theSmil As New StringBuilder
 
-        theHtml.Append("<smil>" & vbNewLine)
-        theHtml.Append(vbTab & "<head>" & vbNewLine)
-        theHtml.Append(vbTab & vbTab & "<layout>" & vbNewLine)
+        theSmil.Append("<smil>" & vbNewLine)
+        theSmil.Append(vbTab & "<head>" & vbNewLine)
+        theSmil.Append(vbTab & vbTab & "<layout>" & vbNewLine)
 
         ' The root layout uses the player size and strBackgroundcolor. The caption region instead
         ' uses strMediaBackgroundcolor, so the two colors can differ.
-        theHtml.Append(vbTab & vbTab & vbTab & "<root-layout height=""" & intHeight.ToString & """ width=""" & intWidth.ToString & """ background-color=""" & strBackgroundcolor.ToString & """ title=""AudioWasp SMIL 1.0"" /> " & vbNewLine)
+        theSmil.Append(vbTab & vbTab & vbTab & "<root-layout height=""" & intHeight.ToString & """ width=""" & intWidth.ToString & """ background-color=""" & strBackgroundcolor.ToString & """ title=""AudioWasp SMIL 1.0"" /> " & vbNewLine)
         ' The caption region has z-index 12, above the audio region's 3, so captions are drawn on
         ' top if the two regions overlap.
-        theHtml.Append(vbTab & vbTab & vbTab & "<region id=""AudioWaspCaptionRegion"" height=""" & intHeightCaptionRegion.ToString & """ width=""" & intWidthCaptionRegion.ToString & """ background-color=""" & strMediaBackgroundcolor.ToString & """ top=""" & intTopCaptionMargin.ToString & """ left=""" & intLeftCaptionMargin.ToString & """ z-index=""12"" /> " & vbNewLine)
+        theSmil.Append(vbTab & vbTab & vbTab & "<region id=""AudioWaspCaptionRegion"" height=""" & intHeightCaptionRegion.ToString & """ width=""" & intWidthCaptionRegion.ToString & """ background-color=""" & strMediaBackgroundcolor.ToString & """ top=""" & intTopCaptionMargin.ToString & """ left=""" & intLeftCaptionMargin.ToString & """ z-index=""12"" /> " & vbNewLine)
         ' The audio region defaults to 0 by 0 because the audio has nothing to display.
-        theHtml.Append(vbTab & vbTab & vbTab & "<region id=""AudioWaspAudioRegion"" width=""" & intWidthAudioRegion.ToString & """ height=""" & intHeightAudioRegion.ToString & """ top=""" & intTopAudioMargin.ToString & """ left=""" & intLeftAudioMargin.ToString & """ z-index=""3"" /> " & vbNewLine)
+        theSmil.Append(vbTab & vbTab & vbTab & "<region id=""AudioWaspAudioRegion"" width=""" & intWidthAudioRegion.ToString & """ height=""" & intHeightAudioRegion.ToString & """ top=""" & intTopAudioMargin.ToString & """ left=""" & intLeftAudioMargin.ToString & """ z-index=""3"" /> " & vbNewLine)
 
-        theHtml.Append(vbTab & vbTab & "</layout>" & vbNewLine)
-        theHtml.Append(vbTab & "</head>" & vbNewLine)
-        theHtml.Append(vbTab & "<body>" & vbNewLine)
-        theHtml.Append(vbTab & vbTab & "<par>" & vbNewLine)
+        theSmil.Append(vbTab & vbTab & "</layout>" & vbNewLine)
+        theSmil.Append(vbTab & "</head>" & vbNewLine)
+        theSmil.Append(vbTab & "<body>" & vbNewLine)
+        theSmil.Append(vbTab & vbTab & "<par>" & vbNewLine)
         ' Inside par, begin 0.00s starts the captions at the same moment as the audio. Caption
         ' times in the text file are therefore measured from the start of the audio.
-        theHtml.Append(vbTab & vbTab & vbTab & "<textstream src=""" & strRealTextSrc.ToString & """ region=""AudioWaspCaptionRegion"" begin=""0.00s"" /> " & vbNewLine)
-        theHtml.Append(vbTab & vbTab & vbTab & "<audio src=""" & strAudioSrc.ToString & """ region=""AudioWaspAudioRegion"" /> " & vbNewLine)
-        theHtml.Append(vbTab & vbTab & "</par>" & vbNewLine)
-        theHtml.Append(vbTab & "</body>" & vbNewLine)
-        theHtml.Append("</smil>" & vbNewLine)
+        theSmil.Append(vbTab & vbTab & vbTab & "<textstream src=""" & strRealTextSrc.ToString & """ region=""AudioWaspCaptionRegion"" begin=""0.00s"" /> " & vbNewLine)
+        theSmil.Append(vbTab & vbTab & vbTab & "<audio src=""" & strAudioSrc.ToString & """ region=""AudioWaspAudioRegion"" /> " & vbNewLine)
+        theSmil.Append(vbTab & vbTab & "</par>" & vbNewLine)
+        theSmil.Append(vbTab & "</body>" & vbNewLine)
+        theSmil.Append("</smil>" & vbNewLine)
 
 
-        Return theHtml.ToString
+        Return theSmil.ToString
 
     End Function
 
@@ -589,7 +589,7 @@ Public Class clsRealProperties
     ''' Same layout as fnSmil01(), except that theUrl is put in front of both source paths.
     ''' </summary>
     Function fnSmil01(ByVal theUrl As String) As String
-        Dim theHtml As New StringBuilder
+        Dim theSmil As New StringBuilder
 
         ' Adds a closing "/" unless theUrl already ends in "/" or "\", so "media" becomes
         ' "media/". An empty theUrl is left empty. A Nothing theUrl fails on .Length.
@@ -597,27 +597,27 @@ Public Class clsRealProperties
             theUrl = theUrl & "/"
         End If
 
-        theHtml.Append("<smil>" & vbNewLine)
-        theHtml.Append(vbTab & "<head>" & vbNewLine)
-        theHtml.Append(vbTab & vbTab & "<layout>" & vbNewLine)
+        theSmil.Append("<smil>" & vbNewLine)
+        theSmil.Append(vbTab & "<head>" & vbNewLine)
+        theSmil.Append(vbTab & vbTab & "<layout>" & vbNewLine)
 
-        theHtml.Append(vbTab & vbTab & vbTab & "<root-layout height=""" & intHeight.ToString & """ width=""" & intWidth.ToString & """ background-color=""" & strBackgroundcolor.ToString & """ title=""AudioWasp SMIL 1.0"" /> " & vbNewLine)
-        theHtml.Append(vbTab & vbTab & vbTab & "<region id=""AudioWaspCaptionRegion"" height=""" & intHeightCaptionRegion.ToString & """ width=""" & intWidthCaptionRegion.ToString & """ background-color=""" & strMediaBackgroundcolor.ToString & """ top=""" & intTopCaptionMargin.ToString & """ left=""" & intLeftCaptionMargin.ToString & """ z-index=""12"" /> " & vbNewLine)
-        theHtml.Append(vbTab & vbTab & vbTab & "<region id=""AudioWaspAudioRegion"" width=""" & intWidthAudioRegion.ToString & """ height=""" & intHeightAudioRegion.ToString & """ top=""" & intTopAudioMargin.ToString & """ left=""" & intLeftAudioMargin.ToString & """ z-index=""3"" /> " & vbNewLine)
+        theSmil.Append(vbTab & vbTab & vbTab & "<root-layout height=""" & intHeight.ToString & """ width=""" & intWidth.ToString & """ background-color=""" & strBackgroundcolor.ToString & """ title=""AudioWasp SMIL 1.0"" /> " & vbNewLine)
+        theSmil.Append(vbTab & vbTab & vbTab & "<region id=""AudioWaspCaptionRegion"" height=""" & intHeightCaptionRegion.ToString & """ width=""" & intWidthCaptionRegion.ToString & """ background-color=""" & strMediaBackgroundcolor.ToString & """ top=""" & intTopCaptionMargin.ToString & """ left=""" & intLeftCaptionMargin.ToString & """ z-index=""12"" /> " & vbNewLine)
+        theSmil.Append(vbTab & vbTab & vbTab & "<region id=""AudioWaspAudioRegion"" width=""" & intWidthAudioRegion.ToString & """ height=""" & intHeightAudioRegion.ToString & """ top=""" & intTopAudioMargin.ToString & """ left=""" & intLeftAudioMargin.ToString & """ z-index=""3"" /> " & vbNewLine)
 
-        theHtml.Append(vbTab & vbTab & "</layout>" & vbNewLine)
-        theHtml.Append(vbTab & "</head>" & vbNewLine)
-        theHtml.Append(vbTab & "<body>" & vbNewLine)
-        theHtml.Append(vbTab & vbTab & "<par>" & vbNewLine)
+        theSmil.Append(vbTab & vbTab & "</layout>" & vbNewLine)
+        theSmil.Append(vbTab & "</head>" & vbNewLine)
+        theSmil.Append(vbTab & "<body>" & vbNewLine)
+        theSmil.Append(vbTab & vbTab & "<par>" & vbNewLine)
         ' theUrl is joined to the stored path with no other separator, so the stored path is used
         ' exactly as it is after the added slash.
-        theHtml.Append(vbTab & vbTab & vbTab & "<textstream src=""" & theUrl & strRealTextSrc.ToString & """ region=""AudioWaspCaptionRegion"" begin=""0.00s"" /> " & vbNewLine)
-        theHtml.Append(vbTab & vbTab & vbTab & "<audio src=""" & theUrl & strAudioSrc.ToString & """ region=""AudioWaspAudioRegion"" /> " & vbNewLine)
-        theHtml.Append(vbTab & vbTab & "</par>" & vbNewLine)
-        theHtml.Append(vbTab & "</body>" & vbNewLine)
-        theHtml.Append("</smil>" & vbNewLine)
+        theSmil.Append(vbTab & vbTab & vbTab & "<textstream src=""" & theUrl & strRealTextSrc.ToString & """ region=""AudioWaspCaptionRegion"" begin=""0.00s"" /> " & vbNewLine)
+        theSmil.Append(vbTab & vbTab & vbTab & "<audio src=""" & theUrl & strAudioSrc.ToString & """ region=""AudioWaspAudioRegion"" /> " & vbNewLine)
+        theSmil.Append(vbTab & vbTab & "</par>" & vbNewLine)
+        theSmil.Append(vbTab & "</body>" & vbNewLine)
+        theSmil.Append("</smil>" & vbNewLine)
 
-        Return theHtml.ToString
+        Return theSmil.ToString
 
     End Function
 

@@ -161,7 +161,7 @@ Public Class JobTests
         Record(Lyrics, {1000, 2000}, {8, 13})
         frm.lbxChoosePlayer.SelectedIndex = 1
         File.Delete(Startup("AudioWASPHtml/HtmlPreview/RealText.rt"))
-        Click(frm.btnCreateSmil)
+        Click(frm.btnCreateSync)
         Assert.That(frm.rtxSami.Text, Does.StartWith("<SAMI>").And.Contain("<sync start=""2000"">").And.Contain(vbTab & "<p class=""encc"">sing along now"))
         Assert.That(frm.rtxQuickTimeText.Text, Does.StartWith("{QTtext}").And.Contain("[00:00:01]").And.Contain("[00:00:12]"))
         Assert.That(frm.rtxRealText.Text, Does.StartWith("<window bgcolor=""#808080"" wordwrap=""True"" duration=""00:00:12"" width=""350"" height=""90""").And.Contain("<time begin=""00:00:02""/><clear/>"))
@@ -232,7 +232,7 @@ Public Class JobTests
     Public Sub J13_GenerateWritesThePlayerPageAndSmilBesideTheMedia()
         OpenAudio(MakeWav(12))
         frm.lbxChoosePlayer.SelectedIndex = 1
-        Click(frm.btnCreateSmil)
+        Click(frm.btnCreateSync)
         Click(frm.btnGenerateLocalHtml)
         Dim strPreview As String = Startup("AudioWASPHtml/HtmlPreview/")
         Assert.That(frm.rtxHtml.Text, Does.Contain("<PARAM NAME=""SRC"" VALUE=""AudioWASPRealSmil.smil"">"))

@@ -21,7 +21,7 @@ Public Class RuleTests
     Public Sub CaptionsCarryPersistingTitlesBlankSleepsAndShowOtherTitlesOnce()
         OpenProject(MakeWav(12), Words, "1000|01|Title [ Persisting Titles... ]", "2000|06|Text  [ Persisting Titles... ]", "3000|09|Sleep",
                     "4000|12|Text  [ Persisting Titles... ]", "5000|15|Title ", "6000|18|Text  ")
-        Click(frm.btnCreateSmil)
+        Click(frm.btnCreateSync)
         Dim strSami As String = File.ReadAllText(Startup("AudioWASPtmp/Sami.smi"))
         Dim fnSync As Func(Of Integer, String, String, String) = Function(intMs, strTitle, strText) "<sync start=""" & intMs & """>" & vbCrLf &
             vbTab & "<p class=""encc"" id=""source"">" & strTitle & vbCrLf & vbTab & "</p>" & vbCrLf & vbTab & "<p class=""encc"">" & strText & vbCrLf & vbTab & "</p>" & vbCrLf & "</sync>"
@@ -35,7 +35,7 @@ Public Class RuleTests
     <Test>
     Public Sub AClickPastTheLastLineGivesABlankCaption()
         OpenProject(MakeWav(12), "hello world" & vbLf, "1000|01|Text  ", "2000|12|Text  ")
-        Click(frm.btnCreateSmil)
+        Click(frm.btnCreateSync)
         Assert.That(File.ReadAllText(Startup("AudioWASPtmp/Sami.smi")), Does.Contain(vbTab & "<p class=""encc"">hello world" & vbCrLf).And.Contain(vbTab & "<p class=""encc"">" & vbCrLf))
     End Sub
 
@@ -120,7 +120,7 @@ Public Class RuleTests
     Public Sub CreateSyncWithNoAudioWarnsAndStillWritesTheCaptions()
         OpenLyrics(Words)
         Answer("OK")
-        Click(frm.btnCreateSmil)
+        Click(frm.btnCreateSync)
         Assert.That(strAnswered, Does.Contain("QuickTime text sync generation failed...").And.Contain("RealText file generation failed..."))
         Assert.That(frm.rtxSami.Text, Does.StartWith("<SAMI>"))
         Assert.That(File.ReadAllText(Startup("AudioWASPtmp/QuickTimeText.txt")), Does.StartWith("{QTtext}"))
@@ -140,7 +140,7 @@ Public Class RuleTests
         OpenProject(MakeWav(12), Words, "1000|12|Text  ", "2000|06|Text  ", "3000|09|Sleep", "4000|15|Sleep")
         strAnswered.Clear()
         Answer("OK")
-        Click(frm.btnCreateSmil)
+        Click(frm.btnCreateSync)
         Assert.That(strAnswered, [Is].EqualTo({"Error - Please email support@audiosync.example"}))
         Assert.That(frm.rtxSami.Text, Does.Contain("<sync start=""2000"">").And.Contain(vbTab & "<p class=""encc"">aa bb cc dd ee" & vbCrLf))
     End Sub
