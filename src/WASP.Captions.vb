@@ -139,7 +139,7 @@ Partial Public Class WASP
         For itemId As Integer = 0 To lvwCount - 1
             Dim itemTime As String = CStr(CLng(lvwSyncView.Items(itemId).Text()))
             Dim textPosition As String = CStr(CLng(lvwSyncView.Items(itemId).SubItems(1).Text))
-            Dim loadedText As String = lvwSyncView.Items(itemId).SubItems(3).Text.ToString
+            Dim loadedText As String = lvwSyncView.Items(itemId).SubItems(3).Text
             Dim nextTime As String
             Dim nextPosition As String
             Dim skipValue As Integer
@@ -353,7 +353,7 @@ Partial Public Class WASP
                 End Try
             End If
 
-            Dim typeBeginning As String = LCase(Mid(itemType, 1, 5)).ToString
+            Dim typeBeginning As String = LCase(Mid(itemType, 1, 5))
 
             ' Title entries emit no sync block of their own. Their text is kept in strTitleText and
             ' shown as the header line of later entries. A type longer than six characters marks
@@ -361,10 +361,10 @@ Partial Public Class WASP
             If typeBeginning = "title" Then
                 Dim itemLength As Integer = itemType.Length
                 If itemLength > 6 Then
-                    strTitleText = strAfterText.ToString
+                    strTitleText = strAfterText
                     partOfTitle = True
                 ElseIf itemLength <= 6 Then
-                    strTitleText = strAfterText.ToString
+                    strTitleText = strAfterText
                     partOfTitle = False
                 End If
 

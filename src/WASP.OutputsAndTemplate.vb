@@ -17,7 +17,6 @@ Partial Public Class WASP
     ''' </summary>
     Private Function fnQuickTimeTextFooter() As String
         Dim qtFoot As New StringBuilder
-        Dim fTagString As String
 
         Try
 
@@ -49,7 +48,6 @@ Partial Public Class WASP
             Dim pattern1 As String = vbCrLf
             Dim pattern2 As String = vbLf
             Dim pattern3 As String = vbCr
-            Dim WordWrapOff As String = " "
 
             Dim replaceWith As String = "<br/>" & vbCrLf
 
@@ -111,8 +109,7 @@ Partial Public Class WASP
 
     Private Function fnMs2Time(ByVal milliseconds As Double) As TimeSpan
         ' TimeSpan.FromMilliseconds rounds to the nearest whole millisecond.
-        Dim ts As TimeSpan = TimeSpan.FromMilliseconds(milliseconds)
-        Return ts
+        Return TimeSpan.FromMilliseconds(milliseconds)
     End Function
 
 
@@ -126,7 +123,6 @@ Partial Public Class WASP
     ''' exception, such as a denied write, is shown in a message. Cancel writes nothing.
     ''' </summary>
     Private Function saveHtml(ByVal theBox As Object) As Boolean
-        Dim returnVal As Boolean
         Dim strFileName As String
 
         'This try block will catch any exceptions that we might throw.
@@ -161,7 +157,6 @@ Partial Public Class WASP
     End Sub
 
     Private Function saveSmil(ByVal theBox As Object) As Boolean
-        Dim returnVal As Boolean
         Dim strFileName As String
 
         'This try block will catch any exceptions that we might throw.
@@ -201,7 +196,6 @@ Partial Public Class WASP
     End Sub
 
     Private Function saveRealText(ByVal theBox As Object) As Boolean
-        Dim returnVal As Boolean
         Dim strFileName As String
 
         'This try block will catch any exceptions that we might throw.
@@ -237,7 +231,6 @@ Partial Public Class WASP
     End Function
 
     Private Function saveSami(ByVal theBox As Object) As Boolean
-        Dim returnVal As Boolean
         Dim strFileName As String
 
         'This try block will catch any exceptions that we might throw.
@@ -276,7 +269,6 @@ Partial Public Class WASP
     End Sub
 
     Private Function saveQuickTimeText(ByVal theBox As Object) As Boolean
-        Dim returnVal As Boolean
         Dim strFileName As String
 
         'This try block will catch any exceptions that we might throw.
@@ -336,7 +328,6 @@ Partial Public Class WASP
 
             Dim strCurrentTime, strWordStart As String
 
-            Dim strCurrentWordStart As String
             Dim lvi As ListViewItem
             Dim astrRow(4) As String
 
@@ -346,15 +337,14 @@ Partial Public Class WASP
 
             strWordStart = rtxLyrics.SelectionStart.ToString
             strWordStart = getWordStartForList(strWordStart)
-            strCurrentWordStart = getFollowingTextForList(strWordStart, 50)
 
             ' Pads the position with leading zeros to as many digits as audioDuration has, so that
             ' comparing list entries as text gives the same order as comparing them as numbers.
             ' For example, if audioDuration has six digits, a position of 9.5 seconds becomes 9500
             ' and then "009500".
-            While strCurrentTime.ToString.Length < audioDuration.ToString.Length
+            While strCurrentTime.Length < audioDuration.ToString.Length
 
-                If strCurrentTime.ToString.Length < audioDuration.ToString.Length Then
+                If strCurrentTime.Length < audioDuration.ToString.Length Then
                     strCurrentTime = "0" & strCurrentTime
                 End If
 
@@ -362,12 +352,12 @@ Partial Public Class WASP
 
             ' The text offset is padded the same way, to the digit count of the lyrics length.
             ' With 1234 characters, offset 57 becomes "0057".
-            While strWordStart.ToString.Length < rtxLyrics.TextLength.ToString.Length
+            While strWordStart.Length < rtxLyrics.TextLength.ToString.Length
                 strWordStart = "0" & strWordStart
             End While
 
-            astrRow(0) = strCurrentTime.ToString
-            astrRow(1) = strWordStart.ToString
+            astrRow(0) = strCurrentTime
+            astrRow(1) = strWordStart
             astrRow(2) = " "
             astrRow(3) = "Sleep"
 
@@ -461,7 +451,7 @@ Partial Public Class WASP
             fnInitializeReal01()
             fnInitializeRealProperties()
 
-            axbChoosePlayerPreview.Navigate(Application.StartupPath.ToString & "\AudioWASPHtml\RealPlayer\RealPlayerTemplate01.htm")
+            axbChoosePlayerPreview.Navigate(Application.StartupPath & "\AudioWASPHtml\RealPlayer\RealPlayerTemplate01.htm")
 
         End If
     End Sub
@@ -480,7 +470,7 @@ Partial Public Class WASP
             rpRealDefault.strName = "AudioWaspRealPlayer"
             rpRealDefault.intWidth = 360
             rpRealDefault.intHeight = 100
-            rpRealDefault.strSrc = Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\AudioWASPRealSmil.smil"
+            rpRealDefault.strSrc = Application.StartupPath & "\AudioWASPHtml\HtmlPreview\AudioWASPRealSmil.smil"
             rpRealDefault.strType = "audio/x-pn-realaudio-plugin"
             rpRealDefault.strControls = "ImageWindow"
             rpRealDefault.strConsole = "AudioWaspConsole"
@@ -508,14 +498,14 @@ Partial Public Class WASP
             rpRealDefault.intHeightCaptionRegion = rpRealDefault.intHeight - (rpRealDefault.intTopCaptionMargin * 2)
             rpRealDefault.intWidthCaptionRegion = rpRealDefault.intWidth - (rpRealDefault.intLeftCaptionMargin * 2)
 
-            rpRealDefault.strRealTextSrc = Application.StartupPath.ToString & "\AudioWASPtmp\RealText.rt"
+            rpRealDefault.strRealTextSrc = Application.StartupPath & "\AudioWASPtmp\RealText.rt"
 
             ' Falls back to the bundled template MP3 when the audio path box does not name an
             ' existing file, including when it is empty.
             If File.Exists(txtAudioFile.Text) Then
                 rpRealDefault.strAudioSrc = txtAudioFile.Text
             Else
-                rpRealDefault.strAudioSrc = Application.StartupPath.ToString & "\AudioWASPHtml\RealPlayer\RealPlayerTemplate01.MP3"
+                rpRealDefault.strAudioSrc = Application.StartupPath & "\AudioWASPHtml\RealPlayer\RealPlayerTemplate01.MP3"
             End If
 
             rpRealDefault.blnWordWrap = True
@@ -531,7 +521,7 @@ Partial Public Class WASP
             rpRealUse.strName = "AudioWaspRealPlayer"
             rpRealUse.intWidth = 360
             rpRealUse.intHeight = 100
-            rpRealUse.strSrc = Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\AudioWASPRealSmil.smil"
+            rpRealUse.strSrc = Application.StartupPath & "\AudioWASPHtml\HtmlPreview\AudioWASPRealSmil.smil"
             rpRealUse.strType = "audio/x-pn-realaudio-plugin"
             rpRealUse.strControls = "ImageWindow"
             rpRealUse.strConsole = "AudioWaspConsole"
@@ -557,12 +547,12 @@ Partial Public Class WASP
             rpRealUse.intHeightCaptionRegion = rpRealUse.intHeight - (rpRealUse.intTopCaptionMargin * 2)
             rpRealUse.intWidthCaptionRegion = rpRealUse.intWidth - (rpRealUse.intLeftCaptionMargin * 2)
 
-            rpRealUse.strRealTextSrc = Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\AudioWASPRealTextFile.rt"
+            rpRealUse.strRealTextSrc = Application.StartupPath & "\AudioWASPHtml\HtmlPreview\AudioWASPRealTextFile.rt"
 
             If File.Exists(txtAudioFile.Text) Then
                 rpRealUse.strAudioSrc = txtAudioFile.Text
             Else
-                rpRealUse.strAudioSrc = Application.StartupPath.ToString & "\AudioWASPHtml\RealPlayer\RealPlayerTemplate01.MP3"
+                rpRealUse.strAudioSrc = Application.StartupPath & "\AudioWASPHtml\RealPlayer\RealPlayerTemplate01.MP3"
             End If
 
             rpRealUse.blnWordWrap = True

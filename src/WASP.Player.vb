@@ -49,8 +49,6 @@ Partial Public Class WASP
         Dim pos As Integer
         Dim lvwpos As Integer
 
-        Dim lbwLine As New ListViewItem
-
 
         sbrStatus.Text = "Creating WASP file..."
         Try
@@ -103,7 +101,7 @@ Partial Public Class WASP
         ' The AudioWASP folder under the startup path is created on every save attempt, even when
         ' the dialog is then cancelled.
         If Not Directory.Exists(System.Windows.Forms.Application.StartupPath + "\" + "AudioWASP") Then
-            Directory.CreateDirectory(System.Windows.Forms.Application.StartupPath.ToString + "\" + "AudioWASP")
+            Directory.CreateDirectory(System.Windows.Forms.Application.StartupPath + "\" + "AudioWASP")
         End If
 
 
@@ -149,10 +147,8 @@ Partial Public Class WASP
                 Loop
 
                 Dim wmpTempMedia As Microsoft.MediaPlayer.Interop.IWMPMedia
-                Dim dur As Double
 
                 wmpTempMedia = wmpPlayer.newMedia(dlgOpenAudio.FileName)
-                dur = wmpTempMedia.duration
                 wmpPlayer.currentMedia = wmpTempMedia
 
                 ' audioDuration is kept in milliseconds. For example, 183.5 s gives 183500. The
@@ -529,7 +525,7 @@ Partial Public Class WASP
     Private Sub setSeekBarCurrentPosition()
         'Convert current live position to hh:mm:ss and set label on form.
 
-        lblAudioPosition3.Text = Microsoft.VisualBasic.Mid(fnMs2Time(wmpPlayer.Ctlcontrols.currentPosition * 1000).ToString, 1, 12).ToString + " s"
+        lblAudioPosition3.Text = Microsoft.VisualBasic.Mid(fnMs2Time(wmpPlayer.Ctlcontrols.currentPosition * 1000).ToString, 1, 12) + " s"
     End Sub
 
     Private Sub btnLyricsFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLyricsFont.Click
@@ -555,7 +551,7 @@ Partial Public Class WASP
     Private Sub trkRatea_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles trkRatea.Scroll
 
         Try
-            setRate(CInt(trkRatea.Value))
+            setRate(trkRatea.Value)
         Catch ex As Exception
             MsgBox("Error: " + ex.ToString)
         End Try
@@ -677,7 +673,7 @@ Partial Public Class WASP
 
         ' Keeps the seek bar, in milliseconds, in step with the live position on each tick.
         trkAudioPosition.Value = 1000 * wmpPlayer.Ctlcontrols.currentPosition
-        lblAudioPosition2.Text = Microsoft.VisualBasic.Mid(fnMs2Time(wmpPlayer.Ctlcontrols.currentPosition * 1000).ToString, 1, 12).ToString + " s"
+        lblAudioPosition2.Text = Microsoft.VisualBasic.Mid(fnMs2Time(wmpPlayer.Ctlcontrols.currentPosition * 1000).ToString, 1, 12) + " s"
         setSeekBarCurrentPosition()
 
 
@@ -732,12 +728,9 @@ Partial Public Class WASP
             If File.Exists(dlgOpenLyrics.FileName) Then
 
                 Dim file_reader As StreamReader
-                Dim file_path As String
 
                 ' File.OpenText reads the lyrics as UTF-8.
                 file_reader = File.OpenText(dlgOpenLyrics.FileName)
-
-                file_path = Path.GetFullPath(dlgOpenLyrics.FileName.ToString)
 
                 rtxLyrics.Text = file_reader.ReadToEnd()
                 file_reader.Close()
@@ -782,19 +775,19 @@ Partial Public Class WASP
             stringFollow = getFollowingTextForList(CInt(stringStartPos), 50)
             ' Pads the time to as many digits as audioDuration has. For example, duration 183500
             ' and time 4200 give "004200". Strings of equal width then compare in numeric order.
-            While stringTime.ToString.Length < audioDuration.ToString.Length
-                If stringTime.ToString.Length < audioDuration.ToString.Length Then
+            While stringTime.Length < audioDuration.ToString.Length
+                If stringTime.Length < audioDuration.ToString.Length Then
                     stringTime = "0" + stringTime
                 End If
             End While
 
             ' Pads the word start to as many digits as the text length has.
-            While stringStartPos.ToString.Length < rtxLyrics.TextLength.ToString.Length
+            While stringStartPos.Length < rtxLyrics.TextLength.ToString.Length
                 stringStartPos = "0" + stringStartPos
             End While
 
-            astrRow(0) = stringTime.ToString
-            astrRow(1) = stringStartPos.ToString
+            astrRow(0) = stringTime
+            astrRow(1) = stringStartPos
             astrRow(2) = stringFollow.ToString
 
             ' Shift marks a title and zSleep marks a sleep. Both together give "Error ". The
@@ -860,7 +853,7 @@ Partial Public Class WASP
 
         ' In "hello world", clicking the r (index 8) finds the space at Mid position 6 with offset
         ' -4. It returns 9 - 4 + 1 = 6, which is the zero-based index of w.
-        getWordStartForList = CInt(i + offset + 1)
+        getWordStartForList = i + offset + 1
 
     End Function
 

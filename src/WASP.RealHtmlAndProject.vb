@@ -40,35 +40,35 @@ Partial Public Class WASP
                 strRealAudioTarget = txtRealAudioTarget.Text
             Else
                 ' Unchecked keeps the source audio's own file name as the copy's name.
-                strRealAudioTarget = Path.GetFileName(txtRealAudioSrc.Text).ToString()
+                strRealAudioTarget = Path.GetFileName(txtRealAudioSrc.Text)
             End If
             If chkRealTextTarget.Checked Then
                 strRealTextTarget = txtRealTextTarget.Text
             End If
             ' The destination name comes from rpRealUse.strRealTextSrc, which is the custom target
             ' name when that box is checked, not from the source textbox.
-            If File.Exists(txtRealRealTextSrc.Text.ToString) And txtRealRealTextSrc.Text.ToString.ToLower <> CType(Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\" & _
-            Path.GetFileName(txtRealRealTextSrc.Text).ToString, String).ToLower Then
+            If File.Exists(txtRealRealTextSrc.Text) And txtRealRealTextSrc.Text.ToLower <> (Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" & _
+            Path.GetFileName(txtRealRealTextSrc.Text)).ToLower Then
                 ' Overwrite is on, so a file of the same name already in the preview folder is
                 ' replaced.
-                System.IO.File.Copy(txtRealRealTextSrc.Text.ToString, CType(Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\" & _
-                Path.GetFileName(rpRealUse.strRealTextSrc.ToString), String), True)
-            ElseIf File.Exists(txtRealRealTextSrc.Text.ToString) And txtRealRealTextSrc.Text = CType(Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\" & _
-            Path.GetFileName(txtRealRealTextSrc.Text).ToString, String) Then
+                System.IO.File.Copy(txtRealRealTextSrc.Text, Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" & _
+                Path.GetFileName(rpRealUse.strRealTextSrc), True)
+            ElseIf File.Exists(txtRealRealTextSrc.Text) And txtRealRealTextSrc.Text = Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" & _
+            Path.GetFileName(txtRealRealTextSrc.Text) Then
                 'do nothing, otherwise we could end up deleting the file...
             End If
-            If File.Exists(txtRealAudioSrc.Text.ToString) And (txtRealAudioSrc.Text <> CType(Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\" & _
-            Path.GetFileName(txtRealAudioSrc.Text).ToString, String) Or txtRealAudioSrc.Text <> CType(Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\" & _
-            strRealAudioTarget, String)) Then
+            If File.Exists(txtRealAudioSrc.Text) And (txtRealAudioSrc.Text <> Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" & _
+            Path.GetFileName(txtRealAudioSrc.Text) Or txtRealAudioSrc.Text <> Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" & _
+            strRealAudioTarget) Then
                 ' File.Copy with overwrite fails on a read-only destination, so attributes are
                 ' reset first.
-                If File.Exists(Application.StartupPath.ToString() + "\AudioWASPHtml\HtmlPreview\" + strRealAudioTarget.ToString) Then
+                If File.Exists(Application.StartupPath + "\AudioWASPHtml\HtmlPreview\" + strRealAudioTarget) Then
                     'The Attributes.ReadOnly property is not on... being a bit more defensive
-                    File.SetAttributes(Application.StartupPath.ToString() + "\AudioWASPHtml\HtmlPreview\" + strRealAudioTarget.ToString, FileAttributes.Normal)
+                    File.SetAttributes(Application.StartupPath + "\AudioWASPHtml\HtmlPreview\" + strRealAudioTarget, FileAttributes.Normal)
                 End If
-                System.IO.File.Copy(txtRealAudioSrc.Text.ToString, CType(Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\" & strRealAudioTarget.ToString, String), True)
-            ElseIf File.Exists(txtRealAudioSrc.Text.ToString) And txtRealAudioSrc.Text = CType(Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\" & _
-            strRealAudioTarget.ToString, String) Then
+                System.IO.File.Copy(txtRealAudioSrc.Text, Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" & strRealAudioTarget, True)
+            ElseIf File.Exists(txtRealAudioSrc.Text) And txtRealAudioSrc.Text = Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" & _
+            strRealAudioTarget Then
                 'Do nothing
             End If
 
@@ -81,16 +81,16 @@ Partial Public Class WASP
 
             ' The old page is removed before writing, so a failed write does not leave a stale
             ' preview behind.
-            If System.IO.File.Exists(Application.StartupPath.ToString() + "\AudioWASPHtml\HtmlPreview\AudioWASPRealHtml.htm") Then
-                System.IO.File.Delete(Application.StartupPath.ToString() + "\AudioWASPHtml\HtmlPreview\AudioWASPRealHtml.htm")
+            If System.IO.File.Exists(Application.StartupPath + "\AudioWASPHtml\HtmlPreview\AudioWASPRealHtml.htm") Then
+                System.IO.File.Delete(Application.StartupPath + "\AudioWASPHtml\HtmlPreview\AudioWASPRealHtml.htm")
             End If
-            Dim strRealHtmlTargetLocation As String = Path.GetFullPath(txtRealSrc.Text.ToString)
+            Dim strRealHtmlTargetLocation As String = Path.GetFullPath(txtRealSrc.Text)
             strHtml = rtxHtml.Text
             ' The full source path is cut to its file name so the page points at the copy beside
             ' it in the preview folder.
-            rtxHtml.Text = strHtml.Replace(rpRealUse.strSrc.ToString, Path.GetFileName(rpRealUse.strSrc.ToString).ToString)
+            rtxHtml.Text = strHtml.Replace(rpRealUse.strSrc, Path.GetFileName(rpRealUse.strSrc))
 
-            Dim strRealHtmlFileName As String = Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\AudioWASPRealHtml.htm"
+            Dim strRealHtmlFileName As String = Application.StartupPath & "\AudioWASPHtml\HtmlPreview\AudioWASPRealHtml.htm"
             Dim fsRealHtmlFile As New System.IO.StreamWriter(strRealHtmlFileName)
             fsRealHtmlFile.WriteLine(rtxHtml.Text)
             fsRealHtmlFile.Flush()
@@ -99,21 +99,21 @@ Partial Public Class WASP
             strSmil = rtxSmil.Text
             ' Same as the HTML: the RealText and audio references become bare file names that
             ' resolve inside the preview folder.
-            strSmil = strSmil.Replace(rpRealUse.strRealTextSrc.ToString, Path.GetFileName(rpRealUse.strRealTextSrc.ToString).ToString)
-            rtxSmil.Text = strSmil.Replace(rpRealUse.strAudioSrc.ToString, Path.GetFileName(rpRealUse.strAudioSrc.ToString).ToString)
+            strSmil = strSmil.Replace(rpRealUse.strRealTextSrc, Path.GetFileName(rpRealUse.strRealTextSrc))
+            rtxSmil.Text = strSmil.Replace(rpRealUse.strAudioSrc, Path.GetFileName(rpRealUse.strAudioSrc))
 
-            If System.IO.File.Exists(Application.StartupPath.ToString() + "\AudioWASPHtml\HtmlPreview\" + strRealSmilTarget) Then
-                System.IO.File.Delete(Application.StartupPath.ToString() + "\AudioWASPHtml\HtmlPreview\" + strRealSmilTarget)
+            If System.IO.File.Exists(Application.StartupPath + "\AudioWASPHtml\HtmlPreview\" + strRealSmilTarget) Then
+                System.IO.File.Delete(Application.StartupPath + "\AudioWASPHtml\HtmlPreview\" + strRealSmilTarget)
             End If
 
-            strRealSmilFileName = Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\" & strRealSmilTarget
+            strRealSmilFileName = Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" & strRealSmilTarget
             fsRealSmilFile = New System.IO.StreamWriter(strRealSmilFileName)
 
             fsRealSmilFile.WriteLine(rtxSmil.Text)
             fsRealSmilFile.Flush()
             fsRealSmilFile.Close()
             ' Navigate only after both writers are closed, so the browser reads complete files.
-            axbPlayerHtml.Navigate(Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\AudioWASPRealHtml.htm")
+            axbPlayerHtml.Navigate(Application.StartupPath & "\AudioWASPHtml\HtmlPreview\AudioWASPRealHtml.htm")
             Return True
         Catch ex As Exception
             MessageBox.Show("HTML generation failed. Please check:" + Chr(13) + Chr(10) + Chr(9) + _
@@ -137,8 +137,7 @@ Partial Public Class WASP
     Private Sub btnOpenRealSmilSrc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenRealSmilSrc.Click
         dlgOpenRealSmilSrc.ShowDialog()
         If File.Exists(dlgOpenRealSmilSrc.FileName) Then
-            Dim strSmilFileSrc As String = dlgOpenRealSmilSrc.FileName
-            txtRealSrc.Text = strSmilFileSrc
+            txtRealSrc.Text = dlgOpenRealSmilSrc.FileName
         End If
         dlgOpenRealSmilSrc.Dispose()
     End Sub
@@ -146,8 +145,7 @@ Partial Public Class WASP
     Private Sub btnOpenRealRealTextSrc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenRealRealTextSrc.Click
         dlgOpenRealRealTextSrc.ShowDialog()
         If File.Exists(dlgOpenRealRealTextSrc.FileName) Then
-            Dim strRealTextFileSrc As String = dlgOpenRealRealTextSrc.FileName
-            txtRealRealTextSrc.Text = strRealTextFileSrc
+            txtRealRealTextSrc.Text = dlgOpenRealRealTextSrc.FileName
         End If
         dlgOpenRealRealTextSrc.Dispose()
     End Sub
@@ -155,8 +153,7 @@ Partial Public Class WASP
     Private Sub btnOpenRealAudioSrc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenRealAudioSrc.Click
         dlgOpenRealAudioSrc.ShowDialog()
         If File.Exists(dlgOpenRealAudioSrc.FileName) Then
-            Dim strAudioFileSrc As String = dlgOpenRealAudioSrc.FileName
-            txtRealAudioSrc.Text = strAudioFileSrc
+            txtRealAudioSrc.Text = dlgOpenRealAudioSrc.FileName
         End If
         dlgOpenRealAudioSrc.Dispose()
     End Sub
@@ -198,7 +195,6 @@ Partial Public Class WASP
 
         If dlgOpenWasp.ShowDialog() = DialogResult.OK AndAlso File.Exists(dlgOpenWasp.FileName) Then
             Dim fsWaspFile As System.IO.StreamReader = File.OpenText(dlgOpenWasp.FileName)
-            Dim strWaspFileName As String = Path.GetFullPath(dlgOpenWasp.FileName.ToString)
             Dim strFields(3) As String 'Initializing this to prevent error of the array being zero... doesn't seem to matter in code though.
             Dim strLineIn As String
 
@@ -217,7 +213,6 @@ Partial Public Class WASP
                 Do
                 Loop Until wmpPlayer.playState = WMPPlayState.wmppsReady
                 Dim wmpTempMedia As IWMPMedia = wmpPlayer.newMedia(strFields(0))
-                Dim dblTempDuration As Double = wmpTempMedia.duration
                 wmpPlayer.currentMedia = wmpTempMedia
                 ' Duration is in seconds and is stored as milliseconds, e.g. 183.5 s becomes
                 ' 183500.
@@ -234,7 +229,6 @@ Partial Public Class WASP
             End If
             If File.Exists(strFields(1)) Then
                 Dim fsLyricsFile As System.IO.StreamReader = File.OpenText(strFields(1))
-                Dim strLyricsFileFullPath As String = Path.GetFullPath(strFields(1))
                 rtxLyrics.Text = fsLyricsFile.ReadToEnd
                 fsLyricsFile.Close()
                 txtLyricsFileName.Text = strFields(1)
@@ -263,7 +257,7 @@ Partial Public Class WASP
                 ' case-insensitive. Only a third field with "leep" starting at its second
                 ' character gets a blank text column. Every other row gets up to 50 characters of
                 ' following text.
-                If CType(LCase(CType(InStr(1, strOneItem(3), "leep", CompareMethod.Text), String)), Double) <> 2 Then
+                If InStr(1, strOneItem(3), "leep", CompareMethod.Text) <> 2 Then
                     strOneItem(2) = getFollowingTextForList(strFields(1), 50)
                 Else
                     strOneItem(2) = " "

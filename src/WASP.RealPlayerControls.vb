@@ -448,9 +448,7 @@ Partial Public Class WASP
 
     Private Sub chkRealLoop_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkRealLoop.CheckedChanged
         If chkRealLoop.Checked = False And chkRealUpdateToDefaults.Checked = True Then
-            ' Converting to text, back to Boolean and to text again yields the same "True" or
-            ' "False" caption as CStr alone would.
-            Me.btnRealLoop.Text = CStr(CBool(Me.rpRealDefault.blnLoop.ToString))
+            Me.btnRealLoop.Text = CStr(Me.rpRealDefault.blnLoop)
         End If
 
         Me.rpRealCustom.blnLoop = CBool(Me.btnRealLoop.Text)

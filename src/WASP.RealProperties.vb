@@ -379,20 +379,20 @@ Partial Public Class WASP
     Private Sub chkRealRealTextSrc_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkRealRealTextSrc.CheckedChanged
         If chkRealRealTextSrc.Checked = False And chkRealUpdateToDefaults.Checked = True Then
 
-            If File.Exists(Application.StartupPath.ToString & "\AudioWASPtmp\RealText.rt") = True Then
+            If File.Exists(Application.StartupPath & "\AudioWASPtmp\RealText.rt") = True Then
 
                 'file exists
                 If MessageBox.Show("The preview directory already contains a file with the same name. Shall I overwrite it?", "Overwrite RealText Preview file", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
 
                     ' The copy overwrites, under the file name of the RealText source currently in
                     ' use, and runs only on Yes.
-                    File.Copy(Application.StartupPath.ToString & "\AudioWASPtmp\RealText.rt", Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\" & Path.GetFileName(rpRealUse.strRealTextSrc), True)
+                    File.Copy(Application.StartupPath & "\AudioWASPtmp\RealText.rt", Application.StartupPath & "\AudioWASPHtml\HtmlPreview\" & Path.GetFileName(rpRealUse.strRealTextSrc), True)
 
                 End If
             Else
                 'file doesn't exist
 
-                txtRealRealTextSrc.Text = Path.GetFileName(Application.StartupPath.ToString & "\AudioWASPHtml\HtmlPreview\AudioWASPAudioFile.rt")
+                txtRealRealTextSrc.Text = Path.GetFileName(Application.StartupPath & "\AudioWASPHtml\HtmlPreview\AudioWASPAudioFile.rt")
             End If
 
 

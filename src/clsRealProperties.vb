@@ -82,11 +82,11 @@ Public Class clsRealProperties
         intWidthCaptionRegion = intWidth - intLeftCaptionMargin * 2
 
         ' The caption text file goes in the AudioWASPtmp subfolder under the startup path.
-        strRealTextSrc = System.Windows.Forms.Application.StartupPath.ToString & "\AudioWASPtmp\RealText.rt"
+        strRealTextSrc = System.Windows.Forms.Application.StartupPath & "\AudioWASPtmp\RealText.rt"
 
         ' The default audio is a template MP3 in the AudioWASPHtml\RealPlayer folder under the
         ' startup path.
-        strAudioSrc = System.Windows.Forms.Application.StartupPath.ToString & "\AudioWASPHtml\RealPlayer\RealPlayerTemplate01.MP3"
+        strAudioSrc = System.Windows.Forms.Application.StartupPath & "\AudioWASPHtml\RealPlayer\RealPlayerTemplate01.MP3"
         blnWordWrap = True
         strTitleColor = "#FFFFFF"
         strTextColor = "#FFFFFF"
