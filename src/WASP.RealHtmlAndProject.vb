@@ -116,10 +116,10 @@ Partial Public Class WASP
             axbPlayerHtml.Navigate(Application.StartupPath & "\AudioWASPHtml\HtmlPreview\AudioWASPRealHtml.htm")
             Return True
         Catch ex As Exception
-            MessageBox.Show("HTML generation failed. Please check:" + Chr(13) + Chr(10) + Chr(9) + _
-                "Are your file names entered?" + Chr(13) + Chr(10) + Chr(9) + "Did you select a template?" + _
-                Chr(13) + Chr(10) + Chr(9) + "Are your source files there?" + Chr(13) + Chr(10) + Chr(9) + _
-                "Is the preview currently playing or paused?" + Chr(13) + Chr(10) + _
+            MessageBox.Show("HTML generation failed. Please check:" + vbCrLf + vbTab + _
+                "Are your file names entered?" + vbCrLf + vbTab + "Did you select a template?" + _
+                vbCrLf + vbTab + "Are your source files there?" + vbCrLf + vbTab + _
+                "Is the preview currently playing or paused?" + vbCrLf + _
                 "To troubleshoot, check and uncheck source files and double check file names. Also see the online documentation.", _
                 "HTML generation failed", _
                 MessageBoxButtons.OK, _
@@ -221,7 +221,7 @@ Partial Public Class WASP
                 initPlayer()
                 txtAudioFile.Text = strFields(0)
             Else
-                MessageBox.Show("The Audio file no longer exists. You will have to locate it and open it manually." + Chr(13) + Chr(10) + _
+                MessageBox.Show("The Audio file no longer exists. You will have to locate it and open it manually." + vbCrLf + _
                 "This could be because you are not working on the same computer or the file has been erased or renamed...", "Audio File Does Not Exist", _
                 MessageBoxButtons.OK, _
                 MessageBoxIcon.Error, _
@@ -234,7 +234,7 @@ Partial Public Class WASP
                 txtLyricsFileName.Text = strFields(1)
                 rtxLyrics.Focus()
             Else
-                MessageBox.Show("The lyrics/text file no longer exists. You will have to locate it and open it manually." + Chr(13) + Chr(10) + _
+                MessageBox.Show("The lyrics/text file no longer exists. You will have to locate it and open it manually." + vbCrLf + _
                 "This could be because you are not working on the same computer or the file has been erased or renamed...", "Lyrics File Does Not Exist", _
                 MessageBoxButtons.OK, _
                 MessageBoxIcon.Error, _
