@@ -69,7 +69,7 @@ Partial Public Class WASP
         Me.hdrTime = New System.Windows.Forms.ColumnHeader
         Me.hdrCharPos = New System.Windows.Forms.ColumnHeader
         Me.hdrText = New System.Windows.Forms.ColumnHeader
-        Me.hdrIsTitle = New System.Windows.Forms.ColumnHeader
+        Me.hdrType = New System.Windows.Forms.ColumnHeader
         Me.txtLyricsFileName = New System.Windows.Forms.TextBox
         Me.rtxLyrics = New System.Windows.Forms.RichTextBox
         Me.btnOpenTexta = New System.Windows.Forms.Button
@@ -854,7 +854,7 @@ Partial Public Class WASP
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.lvwSyncView.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lvwSyncView.CheckBoxes = True
-        Me.lvwSyncView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.hdrTime, Me.hdrCharPos, Me.hdrText, Me.hdrIsTitle})
+        Me.lvwSyncView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.hdrTime, Me.hdrCharPos, Me.hdrText, Me.hdrType})
         Me.lvwSyncView.GridLines = True
         Me.lvwSyncView.LabelEdit = True
         Me.lvwSyncView.Location = New System.Drawing.Point(338, 120)
@@ -878,10 +878,10 @@ Partial Public Class WASP
         Me.hdrText.Text = "Text - 50 Chars"
         Me.hdrText.Width = 223
         '
-        'hdrIsTitle
+        'hdrType
         '
-        Me.hdrIsTitle.Text = "Type (Title, Text, Sleep, Persist)"
-        Me.hdrIsTitle.Width = 163
+        Me.hdrType.Text = "Type (Title, Text, Sleep, Persist)"
+        Me.hdrType.Width = 163
         '
         'txtLyricsFileName
         '

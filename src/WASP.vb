@@ -40,7 +40,7 @@ Partial Public Class WASP
 	Friend WithEvents btnListToggleDeSelectAll As System.Windows.Forms.Button
 	Friend WithEvents rtxLyrics As System.Windows.Forms.RichTextBox
 	Friend WithEvents lblSeekBar As System.Windows.Forms.Label
-	Friend WithEvents hdrIsTitle As System.Windows.Forms.ColumnHeader
+	Friend WithEvents hdrType As System.Windows.Forms.ColumnHeader
 	''' <summary>
 	''' Like the media player, this web browser host is an ActiveX wrapper and needs its COM control
 	''' registered at run time.
